@@ -1,0 +1,286 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCNTonghop
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCNTonghop))
+        Dim GridData_DesignTimeLayout As Janus.Windows.GridEX.GridEXLayout = New Janus.Windows.GridEX.GridEXLayout()
+        Me.grpFooter = New Janus.Windows.EditControls.UIGroupBox()
+        Me.btnExportXLS = New Janus.Windows.EditControls.UIButton()
+        Me.ImgList = New System.Windows.Forms.ImageList(Me.components)
+        Me.btnOpen = New Janus.Windows.EditControls.UIButton()
+        Me.btnClose = New Janus.Windows.EditControls.UIButton()
+        Me.grpHeader = New Janus.Windows.EditControls.UIGroupBox()
+        Me.btnClear = New Janus.Windows.EditControls.UIButton()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtTenKH = New Janus.Windows.GridEX.EditControls.EditBox()
+        Me.btnRefresh = New Janus.Windows.EditControls.UIButton()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtDenNgay = New System.Windows.Forms.DateTimePicker()
+        Me.lblNgay = New System.Windows.Forms.Label()
+        Me.txtTuNgay = New System.Windows.Forms.DateTimePicker()
+        Me.GridData = New Janus.Windows.GridEX.GridEX()
+        Me.GridDataExporter = New Janus.Windows.GridEX.Export.GridEXExporter(Me.components)
+        Me.FoldertoSave = New System.Windows.Forms.FolderBrowserDialog()
+        CType(Me.grpFooter, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpFooter.SuspendLayout()
+        CType(Me.grpHeader, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpHeader.SuspendLayout()
+        CType(Me.GridData, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'grpFooter
+        '
+        Me.grpFooter.BackgroundStyle = Janus.Windows.EditControls.BackgroundStyle.Panel
+        Me.grpFooter.Controls.Add(Me.btnExportXLS)
+        Me.grpFooter.Controls.Add(Me.btnOpen)
+        Me.grpFooter.Controls.Add(Me.btnClose)
+        Me.grpFooter.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grpFooter.FrameStyle = Janus.Windows.EditControls.FrameStyle.None
+        Me.grpFooter.Location = New System.Drawing.Point(0, 450)
+        Me.grpFooter.Name = "grpFooter"
+        Me.grpFooter.Size = New System.Drawing.Size(771, 45)
+        Me.grpFooter.TabIndex = 7
+        Me.grpFooter.VisualStyle = Janus.Windows.UI.Dock.PanelVisualStyle.Office2003
+        '
+        'btnExportXLS
+        '
+        Me.btnExportXLS.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnExportXLS.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnExportXLS.ImageIndex = 11
+        Me.btnExportXLS.ImageList = Me.ImgList
+        Me.btnExportXLS.Location = New System.Drawing.Point(467, 10)
+        Me.btnExportXLS.Name = "btnExportXLS"
+        Me.btnExportXLS.Size = New System.Drawing.Size(95, 28)
+        Me.btnExportXLS.TabIndex = 19
+        Me.btnExportXLS.Text = "Excel"
+        Me.btnExportXLS.VisualStyle = Janus.Windows.UI.VisualStyle.OfficeXP
+        '
+        'ImgList
+        '
+        Me.ImgList.ImageStream = CType(resources.GetObject("ImgList.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImgList.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImgList.Images.SetKeyName(0, "Exit.ICO")
+        Me.ImgList.Images.SetKeyName(1, "CHECKMRK.ICO")
+        Me.ImgList.Images.SetKeyName(2, "Search.ico")
+        Me.ImgList.Images.SetKeyName(3, "Quit.ico")
+        Me.ImgList.Images.SetKeyName(4, "Exit1.ICO")
+        Me.ImgList.Images.SetKeyName(5, "Clear.ico")
+        Me.ImgList.Images.SetKeyName(6, "Open.ico")
+        Me.ImgList.Images.SetKeyName(7, "New.ico")
+        Me.ImgList.Images.SetKeyName(8, "ClearSearch.ico")
+        Me.ImgList.Images.SetKeyName(9, "print.png")
+        Me.ImgList.Images.SetKeyName(10, "Refreshicon.png")
+        Me.ImgList.Images.SetKeyName(11, "excel.jpg")
+        '
+        'btnOpen
+        '
+        Me.btnOpen.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnOpen.Enabled = False
+        Me.btnOpen.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnOpen.ImageIndex = 6
+        Me.btnOpen.ImageList = Me.ImgList
+        Me.btnOpen.Location = New System.Drawing.Point(568, 10)
+        Me.btnOpen.Name = "btnOpen"
+        Me.btnOpen.Size = New System.Drawing.Size(95, 28)
+        Me.btnOpen.TabIndex = 11
+        Me.btnOpen.Text = "Mở"
+        Me.btnOpen.VisualStyle = Janus.Windows.UI.VisualStyle.OfficeXP
+        '
+        'btnClose
+        '
+        Me.btnClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnClose.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnClose.ImageIndex = 4
+        Me.btnClose.ImageList = Me.ImgList
+        Me.btnClose.Location = New System.Drawing.Point(669, 10)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(95, 28)
+        Me.btnClose.TabIndex = 9
+        Me.btnClose.Text = "Đóng"
+        Me.btnClose.VisualStyle = Janus.Windows.UI.VisualStyle.OfficeXP
+        '
+        'grpHeader
+        '
+        Me.grpHeader.BackgroundStyle = Janus.Windows.EditControls.BackgroundStyle.Gradient
+        Me.grpHeader.Controls.Add(Me.btnClear)
+        Me.grpHeader.Controls.Add(Me.Label3)
+        Me.grpHeader.Controls.Add(Me.txtTenKH)
+        Me.grpHeader.Controls.Add(Me.btnRefresh)
+        Me.grpHeader.Controls.Add(Me.Label2)
+        Me.grpHeader.Controls.Add(Me.txtDenNgay)
+        Me.grpHeader.Controls.Add(Me.lblNgay)
+        Me.grpHeader.Controls.Add(Me.txtTuNgay)
+        Me.grpHeader.Dock = System.Windows.Forms.DockStyle.Top
+        Me.grpHeader.FrameStyle = Janus.Windows.EditControls.FrameStyle.None
+        Me.grpHeader.Location = New System.Drawing.Point(0, 0)
+        Me.grpHeader.Name = "grpHeader"
+        Me.grpHeader.Size = New System.Drawing.Size(771, 41)
+        Me.grpHeader.TabIndex = 12
+        Me.grpHeader.VisualStyle = Janus.Windows.UI.Dock.PanelVisualStyle.Office2003
+        '
+        'btnClear
+        '
+        Me.btnClear.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnClear.ImageIndex = 8
+        Me.btnClear.ImageList = Me.ImgList
+        Me.btnClear.Location = New System.Drawing.Point(694, 5)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(29, 28)
+        Me.btnClear.TabIndex = 20
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.Label3.Location = New System.Drawing.Point(320, 12)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(53, 16)
+        Me.Label3.TabIndex = 19
+        Me.Label3.Text = "Tên KH"
+        '
+        'txtTenKH
+        '
+        Me.txtTenKH.ButtonStyle = Janus.Windows.GridEX.EditControls.EditButtonStyle.Ellipsis
+        Me.txtTenKH.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTenKH.Location = New System.Drawing.Point(373, 9)
+        Me.txtTenKH.Name = "txtTenKH"
+        Me.txtTenKH.Size = New System.Drawing.Size(207, 21)
+        Me.txtTenKH.TabIndex = 18
+        Me.txtTenKH.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
+        '
+        'btnRefresh
+        '
+        Me.btnRefresh.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnRefresh.ImageIndex = 10
+        Me.btnRefresh.ImageList = Me.ImgList
+        Me.btnRefresh.Location = New System.Drawing.Point(592, 5)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(95, 29)
+        Me.btnRefresh.TabIndex = 17
+        Me.btnRefresh.Text = "Thực hiện"
+        Me.btnRefresh.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.Label2.Location = New System.Drawing.Point(165, 12)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(31, 16)
+        Me.Label2.TabIndex = 16
+        Me.Label2.Text = "đến"
+        '
+        'txtDenNgay
+        '
+        Me.txtDenNgay.CalendarFont = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDenNgay.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDenNgay.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.txtDenNgay.Location = New System.Drawing.Point(202, 9)
+        Me.txtDenNgay.Name = "txtDenNgay"
+        Me.txtDenNgay.Size = New System.Drawing.Size(92, 22)
+        Me.txtDenNgay.TabIndex = 15
+        Me.txtDenNgay.Value = New Date(2010, 7, 7, 0, 0, 0, 0)
+        '
+        'lblNgay
+        '
+        Me.lblNgay.AutoSize = True
+        Me.lblNgay.BackColor = System.Drawing.Color.Transparent
+        Me.lblNgay.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(163, Byte))
+        Me.lblNgay.Location = New System.Drawing.Point(3, 12)
+        Me.lblNgay.Name = "lblNgay"
+        Me.lblNgay.Size = New System.Drawing.Size(57, 16)
+        Me.lblNgay.TabIndex = 14
+        Me.lblNgay.Text = "Từ ngày"
+        '
+        'txtTuNgay
+        '
+        Me.txtTuNgay.CalendarFont = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTuNgay.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTuNgay.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.txtTuNgay.Location = New System.Drawing.Point(60, 9)
+        Me.txtTuNgay.Name = "txtTuNgay"
+        Me.txtTuNgay.Size = New System.Drawing.Size(95, 22)
+        Me.txtTuNgay.TabIndex = 2
+        Me.txtTuNgay.Value = New Date(2010, 7, 7, 0, 0, 0, 0)
+        '
+        'GridData
+        '
+        Me.GridData.AllowColumnDrag = False
+        Me.GridData.AlternatingColors = True
+        Me.GridData.ColumnAutoResize = True
+        GridData_DesignTimeLayout.LayoutString = resources.GetString("GridData_DesignTimeLayout.LayoutString")
+        Me.GridData.DesignTimeLayout = GridData_DesignTimeLayout
+        Me.GridData.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GridData.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Me.GridData.GroupByBoxVisible = False
+        Me.GridData.Location = New System.Drawing.Point(0, 41)
+        Me.GridData.Name = "GridData"
+        Me.GridData.Size = New System.Drawing.Size(771, 409)
+        Me.GridData.TabIndex = 13
+        Me.GridData.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
+        '
+        'GridDataExporter
+        '
+        Me.GridDataExporter.GridEX = Me.GridData
+        '
+        'frmCNTonghop
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(771, 495)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.GridData)
+        Me.Controls.Add(Me.grpHeader)
+        Me.Controls.Add(Me.grpFooter)
+        Me.Name = "frmCNTonghop"
+        Me.Text = "Tổng hợp công nợ"
+        CType(Me.grpFooter, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpFooter.ResumeLayout(False)
+        CType(Me.grpHeader, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpHeader.ResumeLayout(False)
+        Me.grpHeader.PerformLayout()
+        CType(Me.GridData, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents grpFooter As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents btnOpen As Janus.Windows.EditControls.UIButton
+    Friend WithEvents btnClose As Janus.Windows.EditControls.UIButton
+    Friend WithEvents grpHeader As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents btnClear As Janus.Windows.EditControls.UIButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtTenKH As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents btnRefresh As Janus.Windows.EditControls.UIButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtDenNgay As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblNgay As System.Windows.Forms.Label
+    Friend WithEvents txtTuNgay As System.Windows.Forms.DateTimePicker
+    Friend WithEvents GridData As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GridDataExporter As Janus.Windows.GridEX.Export.GridEXExporter
+    Friend WithEvents FoldertoSave As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents btnExportXLS As Janus.Windows.EditControls.UIButton
+    Friend WithEvents ImgList As System.Windows.Forms.ImageList
+End Class

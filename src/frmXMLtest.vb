@@ -1,0 +1,35 @@
+Option Compare Text
+
+Public Class frmXMLtest
+
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
+        ' The dialog result is ignored; on cancel FileName keeps its previous value.
+        OpenFile.ShowDialog()
+        txtfilename.Text = OpenFile.FileName
+    End Sub
+
+    Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click
+        If txtfilename.Text <> String.Empty Then
+
+            Try
+                Dim strConn As New OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & txtfilename.Text & ";Extended Properties=Excel 8.0;")
+
+                Dim myAdapter As New OleDb.OleDbDataAdapter("select * from [Sheet1$]", strConn)
+                ' Fill names its first table Table; this mapping turns each row into a Product
+                ' element.
+                myAdapter.TableMappings.Add("Table", "Product")
+
+                Dim ds As New DataSet
+                myAdapter.Fill(ds)
+                strConn.Close()
+
+                ' A relative path, so the file lands in the current working directory, replacing
+                ' any earlier one.
+                ds.WriteXml("Product.xml")
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            End Try
+
+        End If
+    End Sub
+End Class
