@@ -1,0 +1,69 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.MenuMain = New System.Windows.Forms.MenuStrip()
+        Me.mnuHethong = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuXMLtest = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuThoat = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuMain.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'MenuMain
+        '
+        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong})
+        Me.MenuMain.Name = "MenuMain"
+        '
+        'mnuHethong
+        '
+        Me.mnuHethong.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuXMLtest, Me.mnuThoat})
+        Me.mnuHethong.Name = "mnuHethong"
+        Me.mnuHethong.Text = "Hệ thống"
+        '
+        'mnuXMLtest
+        '
+        Me.mnuXMLtest.Name = "mnuXMLtest"
+        Me.mnuXMLtest.Text = "Excel → XML"
+        '
+        'mnuThoat
+        '
+        Me.mnuThoat.Name = "mnuThoat"
+        Me.mnuThoat.Text = "Thoát"
+        '
+        'frmMain
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1024, 700)
+        Me.Controls.Add(Me.MenuMain)
+        Me.IsMdiContainer = True
+        Me.MainMenuStrip = Me.MenuMain
+        Me.Name = "frmMain"
+        Me.Text = "CALDAVIO"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.MenuMain.ResumeLayout(False)
+        Me.MenuMain.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents MenuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuHethong As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuXMLtest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuThoat As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,18 @@
+''' <summary>
+''' The main window: every screen opens from its menu, as an MDI child or as a dialog.
+''' </summary>
+Public Class frmMain
+    Private Sub OpenChild(ByVal frm As Form)
+        frm.MdiParent = Me
+        frm.Show()
+        frm.WindowState = FormWindowState.Maximized
+    End Sub
+
+    Private Sub mnuXMLtest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuXMLtest.Click
+        OpenChild(New frmXMLtest)
+    End Sub
+
+    Private Sub mnuThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuThoat.Click
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,114 @@
+Imports System.Collections.Concurrent
+Imports System.Linq
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs the tests' form work on one STA thread, as the program runs on one UI thread, starts the
+''' program's main window once, and answers the modal dialogs that the forms open.
+''' </summary>
+Public Module UI
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private uiThread As Thread
+    Private mainWindow As frmMain
+
+    Public Sub Run(ByVal action As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(Sub()
+                                      Do
+                                          Dim item As Action = Nothing
+                                          If work.TryTake(item, 20) Then item()
+                                          Application.DoEvents()
+                                      Loop
+                                  End Sub)
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.IsBackground = True
+            uiThread.Start()
+        End If
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim done As New ManualResetEventSlim
+        work.Add(Sub()
+                     Try
+                         action()
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(ex)
+                     End Try
+                     done.Set()
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' The main window as the program's start creates it (MyApplication.OnCreateMainForm), shown.
+    ''' </summary>
+    Public Function Main() As frmMain
+        If mainWindow Is Nothing OrElse mainWindow.IsDisposed Then
+            Dim app As New Global.CALDAVIO.My.MyApplication
+            Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            app.GetType().GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
+            mainWindow = CType(app.GetType().GetProperty("MainForm", flags).GetValue(app), frmMain)
+            mainWindow.Show()
+        End If
+        For Each child In mainWindow.MdiChildren
+            child.Close()
+        Next
+        Return mainWindow
+    End Function
+
+    ''' <summary>
+    ''' Clicks the main menu item with this caption and returns the form it opened.
+    ''' </summary>
+    Public Function Open(ByVal caption As String) As Form
+        Dim before = Application.OpenForms.Cast(Of Form).ToList()
+        FindItem(Main().MenuMain.Items, caption).PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.Cast(Of Form).First(Function(f) Not before.Contains(f))
+    End Function
+
+    Private Function FindItem(ByVal items As ToolStripItemCollection, ByVal caption As String) As ToolStripMenuItem
+        For Each item In items.OfType(Of ToolStripMenuItem)()
+            If item.Text = caption Then Return item
+            Dim found = FindItem(item.DropDownItems, caption)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Runs the action; each modal dialog that opens meanwhile is handed to onDialog, which closes it.
+    ''' </summary>
+    Public Sub WithDialogs(ByVal onDialog As Action(Of Form), ByVal action As Action)
+        Dim seen As New HashSet(Of Form)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f.Modal AndAlso f.Visible AndAlso seen.Add(f) Then onDialog(f)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action, answers each message box with the given button and returns their texts.
+    ''' </summary>
+    Public Function Messages(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
+        Dim texts As New List(Of String)
+        WithDialogs(Sub(f)
+                        texts.Add(MessageText(f))
+                        f.DialogResult = answer
+                    End Sub, action)
+        Return texts
+    End Function
+
+    Public Function MessageText(ByVal f As Form) As String
+        Dim field = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
+    End Function
+End Module
