@@ -19,6 +19,10 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.MenuMain = New System.Windows.Forms.MenuStrip()
         Me.mnuHethong = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSystemInfo = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSystemFTP = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSystemChuky = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNewData = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuXMLtest = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuThoat = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuMain.SuspendLayout()
@@ -31,9 +35,29 @@ Partial Class frmMain
         '
         'mnuHethong
         '
-        Me.mnuHethong.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuXMLtest, Me.mnuThoat})
+        Me.mnuHethong.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSystemInfo, Me.mnuSystemFTP, Me.mnuSystemChuky, Me.mnuNewData, Me.mnuXMLtest, Me.mnuThoat})
         Me.mnuHethong.Name = "mnuHethong"
         Me.mnuHethong.Text = "Hệ thống"
+        '
+        'mnuSystemInfo
+        '
+        Me.mnuSystemInfo.Name = "mnuSystemInfo"
+        Me.mnuSystemInfo.Text = "Thông tin hệ thống"
+        '
+        'mnuSystemFTP
+        '
+        Me.mnuSystemFTP.Name = "mnuSystemFTP"
+        Me.mnuSystemFTP.Text = "FTP"
+        '
+        'mnuSystemChuky
+        '
+        Me.mnuSystemChuky.Name = "mnuSystemChuky"
+        Me.mnuSystemChuky.Text = "Chu kỳ bán hàng"
+        '
+        'mnuNewData
+        '
+        Me.mnuNewData.Name = "mnuNewData"
+        Me.mnuNewData.Text = "Tạo dữ liệu mới"
         '
         'mnuXMLtest
         '
@@ -64,6 +88,10 @@ Partial Class frmMain
     End Sub
     Friend WithEvents MenuMain As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuHethong As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemFTP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemChuky As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNewData As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuXMLtest As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuThoat As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -8,6 +8,23 @@ Public Class frmMain
         frm.WindowState = FormWindowState.Maximized
     End Sub
 
+    Private Sub mnuSystemInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemInfo.Click
+        OpenChild(New frmSystemInfo)
+    End Sub
+
+    Private Sub mnuSystemFTP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemFTP.Click
+        OpenChild(New frmSystemFTP)
+    End Sub
+
+    Private Sub mnuSystemChuky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemChuky.Click
+        OpenChild(New frmSystemChuky)
+    End Sub
+
+    Private Sub mnuNewData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewData.Click
+        Dim frNewData As New frmNewData
+        frNewData.ShowDialog()
+    End Sub
+
     Private Sub mnuXMLtest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuXMLtest.Click
         OpenChild(New frmXMLtest)
     End Sub

@@ -58,13 +58,13 @@ Public Module UI
     End Function
 
     ''' <summary>
-    ''' Clicks the main menu item with this caption and returns the form it opened.
+    ''' Clicks the main menu item with this caption and returns the MDI child it opened.
     ''' </summary>
     Public Function Open(ByVal caption As String) As Form
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        FindItem(Main().MenuMain.Items, caption).PerformClick()
+        Dim main = UI.Main()
+        FindItem(main.MenuMain.Items, caption).PerformClick()
         Application.DoEvents()
-        Return Application.OpenForms.Cast(Of Form).First(Function(f) Not before.Contains(f))
+        Return main.ActiveMdiChild
     End Function
 
     Private Function FindItem(ByVal items As ToolStripItemCollection, ByVal caption As String) As ToolStripMenuItem
@@ -84,7 +84,7 @@ Public Module UI
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal AndAlso f.Visible AndAlso seen.Add(f) Then onDialog(f)
+                                       If f.Modal AndAlso f.Visible AndAlso seen.Add(f) Then f.BeginInvoke(onDialog, f)
                                    Next
                                End Sub
         timer.Start()
@@ -111,4 +111,17 @@ Public Module UI
         Dim field = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         Return If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
     End Function
+End Module
+
+''' <summary>
+''' Edits a grid cell as a user does: select it, type, leave the editor.
+''' </summary>
+Public Module GridInput
+    Public Sub EditCell(ByVal grid As Janus.Windows.GridEX.GridEX, ByVal row As Integer, ByVal column As String, ByVal text As String)
+        Dim dgv = CType(grid.Controls(0), DataGridView)
+        dgv.CurrentCell = dgv(column, row)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = text
+        dgv.EndEdit()
+    End Sub
 End Module
