@@ -25,12 +25,18 @@ Partial Class frmMain
         Me.mnuNewData = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuXMLtest = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuThoat = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDanhmuc = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNhanvien = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKhachhang = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDMS = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKhachhangChange = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKhachhangNVEdit = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuMain.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuMain
         '
-        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong})
+        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc})
         Me.MenuMain.Name = "MenuMain"
         '
         'mnuHethong
@@ -69,6 +75,37 @@ Partial Class frmMain
         Me.mnuThoat.Name = "mnuThoat"
         Me.mnuThoat.Text = "Thoát"
         '
+        'mnuDanhmuc
+        '
+        Me.mnuDanhmuc.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNhanvien, Me.mnuKhachhang, Me.mnuDMS, Me.mnuKhachhangChange, Me.mnuKhachhangNVEdit})
+        Me.mnuDanhmuc.Name = "mnuDanhmuc"
+        Me.mnuDanhmuc.Text = "Danh mục"
+        '
+        'mnuNhanvien
+        '
+        Me.mnuNhanvien.Name = "mnuNhanvien"
+        Me.mnuNhanvien.Text = "Nhân viên"
+        '
+        'mnuKhachhang
+        '
+        Me.mnuKhachhang.Name = "mnuKhachhang"
+        Me.mnuKhachhang.Text = "Khách hàng"
+        '
+        'mnuDMS
+        '
+        Me.mnuDMS.Name = "mnuDMS"
+        Me.mnuDMS.Text = "Khách hàng DMS"
+        '
+        'mnuKhachhangChange
+        '
+        Me.mnuKhachhangChange.Name = "mnuKhachhangChange"
+        Me.mnuKhachhangChange.Text = "Chuyển khách hàng"
+        '
+        'mnuKhachhangNVEdit
+        '
+        Me.mnuKhachhangNVEdit.Name = "mnuKhachhangNVEdit"
+        Me.mnuKhachhangNVEdit.Text = "Phân khách hàng"
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -94,4 +131,10 @@ Partial Class frmMain
     Friend WithEvents mnuNewData As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuXMLtest As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuThoat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDanhmuc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNhanvien As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKhachhang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKhachhangChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKhachhangNVEdit As System.Windows.Forms.ToolStripMenuItem
 End Class

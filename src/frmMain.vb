@@ -29,6 +29,28 @@ Public Class frmMain
         OpenChild(New frmXMLtest)
     End Sub
 
+    Private Sub mnuNhanvien_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNhanvien.Click
+        OpenChild(New frmNhanvien)
+    End Sub
+
+    Private Sub mnuKhachhang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKhachhang.Click
+        OpenChild(New frmKhachhang)
+    End Sub
+
+    Private Sub mnuDMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDMS.Click
+        OpenChild(New frmDMS)
+    End Sub
+
+    Private Sub mnuKhachhangChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKhachhangChange.Click
+        Dim frKhachhangChange As New frmKhachhangChange
+        frKhachhangChange.ShowDialog()
+    End Sub
+
+    Private Sub mnuKhachhangNVEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKhachhangNVEdit.Click
+        Dim frKhachhangNVEdit As New frmKhachhangNVEdit
+        frKhachhangNVEdit.ShowDialog()
+    End Sub
+
     Private Sub mnuThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuThoat.Click
         Me.Close()
     End Sub

@@ -107,6 +107,30 @@ Public Module UI
         Return texts
     End Function
 
+    ''' <summary>
+    ''' Runs open, which shows a T dialog; steps drive that dialog, and each other dialog meanwhile
+    ''' (a message box) is answered with the given button. Returns the message boxes' texts.
+    ''' </summary>
+    Public Function Dialog(Of T As Form)(ByVal open As Action, ByVal steps As Action(Of T), Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim failure As ExceptionDispatchInfo = Nothing
+        WithDialogs(Sub(f)
+                        If TypeOf f Is T Then
+                            Try
+                                steps(CType(f, T))
+                            Catch ex As Exception
+                                failure = ExceptionDispatchInfo.Capture(ex)
+                            End Try
+                            If f.Visible Then f.Close()
+                        Else
+                            texts.Add(MessageText(f))
+                            f.DialogResult = answer
+                        End If
+                    End Sub, open)
+        If failure IsNot Nothing Then failure.Throw()
+        Return texts
+    End Function
+
     Public Function MessageText(ByVal f As Form) As String
         Dim field = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         Return If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
