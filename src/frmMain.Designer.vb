@@ -31,12 +31,17 @@ Partial Class frmMain
         Me.mnuDMS = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuKhachhangChange = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuKhachhangNVEdit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSanpham = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuChonSanpham = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCTKM = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKho = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKMtoHB = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuMain.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuMain
         '
-        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc})
+        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc, Me.mnuKho})
         Me.MenuMain.Name = "MenuMain"
         '
         'mnuHethong
@@ -77,7 +82,7 @@ Partial Class frmMain
         '
         'mnuDanhmuc
         '
-        Me.mnuDanhmuc.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNhanvien, Me.mnuKhachhang, Me.mnuDMS, Me.mnuKhachhangChange, Me.mnuKhachhangNVEdit})
+        Me.mnuDanhmuc.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNhanvien, Me.mnuKhachhang, Me.mnuDMS, Me.mnuKhachhangChange, Me.mnuKhachhangNVEdit, Me.mnuSanpham, Me.mnuChonSanpham, Me.mnuCTKM})
         Me.mnuDanhmuc.Name = "mnuDanhmuc"
         Me.mnuDanhmuc.Text = "Danh mục"
         '
@@ -105,6 +110,32 @@ Partial Class frmMain
         '
         Me.mnuKhachhangNVEdit.Name = "mnuKhachhangNVEdit"
         Me.mnuKhachhangNVEdit.Text = "Phân khách hàng"
+        '
+        'mnuSanpham
+        '
+        Me.mnuSanpham.Name = "mnuSanpham"
+        Me.mnuSanpham.Text = "Sản phẩm"
+        '
+        'mnuChonSanpham
+        '
+        Me.mnuChonSanpham.Name = "mnuChonSanpham"
+        Me.mnuChonSanpham.Text = "Chọn sản phẩm"
+        '
+        'mnuCTKM
+        '
+        Me.mnuCTKM.Name = "mnuCTKM"
+        Me.mnuCTKM.Text = "Chương trình KM"
+        '
+        'mnuKho
+        '
+        Me.mnuKho.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuKMtoHB})
+        Me.mnuKho.Name = "mnuKho"
+        Me.mnuKho.Text = "Kho"
+        '
+        'mnuKMtoHB
+        '
+        Me.mnuKMtoHB.Name = "mnuKMtoHB"
+        Me.mnuKMtoHB.Text = "Chuyển hàng KM thành hàng bán"
         '
         'frmMain
         '
@@ -137,4 +168,9 @@ Partial Class frmMain
     Friend WithEvents mnuDMS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuKhachhangChange As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuKhachhangNVEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSanpham As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuChonSanpham As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCTKM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKho As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKMtoHB As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -51,6 +51,33 @@ Public Class frmMain
         frKhachhangNVEdit.ShowDialog()
     End Sub
 
+    Private Sub mnuSanpham_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSanpham.Click
+        OpenChild(New frmSanpham)
+    End Sub
+
+    Private WithEvents frChonSanpham As frmChonSanpham
+
+    Private Sub mnuChonSanpham_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChonSanpham.Click
+        frChonSanpham = New frmChonSanpham
+        frChonSanpham.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Nothing else opens the product picker, so its pick is shown here.
+    ''' </summary>
+    Private Sub frChonSanpham_modeupdate() Handles frChonSanpham.modeupdate
+        MsgBox(frmChonSanpham.MaSP & " - " & frmChonSanpham.TenSP & " (" & frmChonSanpham.DVT & ", " & Format(frmChonSanpham.Dongia, "#,##0") & ")", MsgBoxStyle.Information, "Chọn sản phẩm")
+    End Sub
+
+    Private Sub mnuCTKM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCTKM.Click
+        OpenChild(New frmCTKM)
+    End Sub
+
+    Private Sub mnuKMtoHB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKMtoHB.Click
+        Dim frKMtoHB As New frmKMtoHB
+        frKMtoHB.ShowDialog()
+    End Sub
+
     Private Sub mnuThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuThoat.Click
         Me.Close()
     End Sub
