@@ -36,6 +36,8 @@ Partial Class frmMain
         Me.mnuCTKM = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuKho = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuKMtoHB = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDSNhapkho = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDSXuatkho = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuMain.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -128,7 +130,7 @@ Partial Class frmMain
         '
         'mnuKho
         '
-        Me.mnuKho.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuKMtoHB})
+        Me.mnuKho.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuKMtoHB, Me.mnuDSNhapkho, Me.mnuDSXuatkho})
         Me.mnuKho.Name = "mnuKho"
         Me.mnuKho.Text = "Kho"
         '
@@ -136,6 +138,16 @@ Partial Class frmMain
         '
         Me.mnuKMtoHB.Name = "mnuKMtoHB"
         Me.mnuKMtoHB.Text = "Chuyển hàng KM thành hàng bán"
+        '
+        'mnuDSNhapkho
+        '
+        Me.mnuDSNhapkho.Name = "mnuDSNhapkho"
+        Me.mnuDSNhapkho.Text = "Danh sách nhập kho"
+        '
+        'mnuDSXuatkho
+        '
+        Me.mnuDSXuatkho.Name = "mnuDSXuatkho"
+        Me.mnuDSXuatkho.Text = "Danh sách xuất kho"
         '
         'frmMain
         '
@@ -173,4 +185,6 @@ Partial Class frmMain
     Friend WithEvents mnuCTKM As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuKho As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuKMtoHB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDSNhapkho As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDSXuatkho As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -78,6 +78,14 @@ Public Class frmMain
         frKMtoHB.ShowDialog()
     End Sub
 
+    Private Sub mnuDSNhapkho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDSNhapkho.Click
+        OpenChild(New frmDSNhapkho)
+    End Sub
+
+    Private Sub mnuDSXuatkho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDSXuatkho.Click
+        OpenChild(New frmDSXuatkho)
+    End Sub
+
     Private Sub mnuThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuThoat.Click
         Me.Close()
     End Sub

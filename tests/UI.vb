@@ -13,6 +13,9 @@ Public Module UI
     Private uiThread As Thread
     Private mainWindow As frmMain
 
+    ''' <summary>
+    ''' Runs the action on the UI thread, after closing the screens that an earlier test left open.
+    ''' </summary>
     Public Sub Run(ByVal action As Action)
         If uiThread Is Nothing Then
             uiThread = New Thread(Sub()
@@ -30,6 +33,11 @@ Public Module UI
         Dim done As New ManualResetEventSlim
         work.Add(Sub()
                      Try
+                         If mainWindow IsNot Nothing Then
+                             For Each child In mainWindow.MdiChildren
+                                 child.Close()
+                             Next
+                         End If
                          action()
                      Catch ex As Exception
                          failure = ExceptionDispatchInfo.Capture(ex)
@@ -51,9 +59,6 @@ Public Module UI
             mainWindow = CType(app.GetType().GetProperty("MainForm", flags).GetValue(app), frmMain)
             mainWindow.Show()
         End If
-        For Each child In mainWindow.MdiChildren
-            child.Close()
-        Next
         Return mainWindow
     End Function
 
@@ -147,5 +152,31 @@ Public Module GridInput
         dgv.BeginEdit(True)
         dgv.EditingControl.Text = text
         dgv.EndEdit()
+    End Sub
+End Module
+
+''' <summary>
+''' Mouse and key input that the forms handle as events of a control.
+''' </summary>
+Public Module Input
+    Private Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {args})
+    End Sub
+
+    Public Sub Click(ByVal target As Control)
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Public Sub DoubleClick(ByVal target As Control)
+        Raise(target, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    Public Sub Key(ByVal target As Control, ByVal k As Keys)
+        Raise(target, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
+    Public Sub SelectRow(ByVal grid As Janus.Windows.GridEX.GridEX, ByVal row As Integer)
+        Dim dgv = CType(grid.Controls(0), DataGridView)
+        dgv.CurrentCell = dgv(0, row)
     End Sub
 End Module
