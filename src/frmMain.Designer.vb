@@ -38,12 +38,23 @@ Partial Class frmMain
         Me.mnuKMtoHB = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuDSNhapkho = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuDSXuatkho = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuBaocao = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDraft = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKhongmua = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuTonkho = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuXuatNhap = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuTonkhoSV = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuBaophu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDoanhsoCTKM = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCongno = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCNTonghop = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuChonKH = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuMain.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuMain
         '
-        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc, Me.mnuKho})
+        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc, Me.mnuKho, Me.mnuBaocao, Me.mnuCongno})
         Me.MenuMain.Name = "MenuMain"
         '
         'mnuHethong
@@ -149,6 +160,63 @@ Partial Class frmMain
         Me.mnuDSXuatkho.Name = "mnuDSXuatkho"
         Me.mnuDSXuatkho.Text = "Danh sách xuất kho"
         '
+        'mnuBaocao
+        '
+        Me.mnuBaocao.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDraft, Me.mnuKhongmua, Me.mnuTonkho, Me.mnuXuatNhap, Me.mnuTonkhoSV, Me.mnuBaophu, Me.mnuDoanhsoCTKM})
+        Me.mnuBaocao.Name = "mnuBaocao"
+        Me.mnuBaocao.Text = "Báo cáo"
+        '
+        'mnuDraft
+        '
+        Me.mnuDraft.Name = "mnuDraft"
+        Me.mnuDraft.Text = "Tổng hợp"
+        '
+        'mnuKhongmua
+        '
+        Me.mnuKhongmua.Name = "mnuKhongmua"
+        Me.mnuKhongmua.Text = "KH không mua"
+        '
+        'mnuTonkho
+        '
+        Me.mnuTonkho.Name = "mnuTonkho"
+        Me.mnuTonkho.Text = "Tồn kho"
+        '
+        'mnuXuatNhap
+        '
+        Me.mnuXuatNhap.Name = "mnuXuatNhap"
+        Me.mnuXuatNhap.Text = "Xuất nhập tồn"
+        '
+        'mnuTonkhoSV
+        '
+        Me.mnuTonkhoSV.Name = "mnuTonkhoSV"
+        Me.mnuTonkhoSV.Text = "Tồn kho server"
+        '
+        'mnuBaophu
+        '
+        Me.mnuBaophu.Name = "mnuBaophu"
+        Me.mnuBaophu.Text = "Báo phủ"
+        '
+        'mnuDoanhsoCTKM
+        '
+        Me.mnuDoanhsoCTKM.Name = "mnuDoanhsoCTKM"
+        Me.mnuDoanhsoCTKM.Text = "Doanh số CTKM"
+        '
+        'mnuCongno
+        '
+        Me.mnuCongno.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCNTonghop, Me.mnuChonKH})
+        Me.mnuCongno.Name = "mnuCongno"
+        Me.mnuCongno.Text = "Công nợ"
+        '
+        'mnuCNTonghop
+        '
+        Me.mnuCNTonghop.Name = "mnuCNTonghop"
+        Me.mnuCNTonghop.Text = "Công nợ tổng hợp"
+        '
+        'mnuChonKH
+        '
+        Me.mnuChonKH.Name = "mnuChonKH"
+        Me.mnuChonKH.Text = "Chọn khách hàng công nợ"
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -187,4 +255,15 @@ Partial Class frmMain
     Friend WithEvents mnuKMtoHB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDSNhapkho As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDSXuatkho As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBaocao As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDraft As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKhongmua As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTonkho As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuXuatNhap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTonkhoSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBaophu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDoanhsoCTKM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCongno As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCNTonghop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuChonKH As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -86,6 +86,52 @@ Public Class frmMain
         OpenChild(New frmDSXuatkho)
     End Sub
 
+    Private Sub mnuDraft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDraft.Click
+        OpenChild(New frmDraft)
+    End Sub
+
+    Private Sub mnuKhongmua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKhongmua.Click
+        OpenChild(New frmKhongmua)
+    End Sub
+
+    Private Sub mnuTonkho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTonkho.Click
+        OpenChild(New frmTonkho)
+    End Sub
+
+    Private Sub mnuXuatNhap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuXuatNhap.Click
+        OpenChild(New frmXuatNhap)
+    End Sub
+
+    Private Sub mnuTonkhoSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTonkhoSV.Click
+        OpenChild(New frmTonkhoSV)
+    End Sub
+
+    Private Sub mnuBaophu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBaophu.Click
+        OpenChild(New frmBaophu)
+    End Sub
+
+    Private Sub mnuDoanhsoCTKM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDoanhsoCTKM.Click
+        OpenChild(New frmDoanhsoCTKM)
+    End Sub
+
+    Private Sub mnuCNTonghop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCNTonghop.Click
+        OpenChild(New frmCNTonghop)
+    End Sub
+
+    Private WithEvents frChonKH As frmChonKH
+
+    Private Sub mnuChonKH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChonKH.Click
+        frChonKH = New frmChonKH
+        frChonKH.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Nothing else opens the receivables customer picker, so its pick is shown here.
+    ''' </summary>
+    Private Sub frChonKH_modeupdate() Handles frChonKH.modeupdate
+        MsgBox(frmChonKH.MaKH & " - " & frmChonKH.TenKH, MsgBoxStyle.Information, "Chọn khách hàng")
+    End Sub
+
     Private Sub mnuThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuThoat.Click
         Me.Close()
     End Sub

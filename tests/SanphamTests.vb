@@ -8,22 +8,16 @@ Public Class SanphamTests
     <Fact>
     Public Sub ListsProductsAndExportsThem()
         SeedProducts()
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "caldavio-sp")
-        IO.Directory.CreateDirectory(folder)
-        IO.File.Delete(IO.Path.Combine(folder, "DanhsachSanpham.xls"))
         UI.Run(Sub()
                    Dim frm = CType(UI.Open("Sản phẩm"), frmSanpham)
                    Assert.Equal("2 sản phẩm", frm.lblTS.Text)
-                   frm.FoldertoSave.SelectedPath = folder
-                   Dim shown = UI.Messages(Sub() frm.btnExportXLS.PerformClick())
+                   Dim shown As New List(Of String)
+                   Dim sheet = Export.Run(frm.FoldertoSave, frm.btnExportXLS, "DanhsachSanpham.xls", shown)
                    Assert.Equal("Đã kết chuyển ra Excel, tên tập tin: DanhsachSanpham.xls", shown.Last())
+                   Assert.Equal(2, sheet.LastRowNum)
+                   Assert.Equal("Tên SP", sheet.GetRow(0).GetCell(3).StringCellValue)
+                   Assert.Equal("Nước suối 500ml", sheet.GetRow(1).GetCell(3).StringCellValue)
                End Sub)
-        Using fs = IO.File.OpenRead(IO.Path.Combine(folder, "DanhsachSanpham.xls"))
-            Dim sheet = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
-            Assert.Equal(2, sheet.LastRowNum)
-            Assert.Equal("Tên SP", sheet.GetRow(0).GetCell(3).StringCellValue)
-            Assert.Equal("Nước suối 500ml", sheet.GetRow(1).GetCell(3).StringCellValue)
-        End Using
     End Sub
 
     <Fact>

@@ -180,3 +180,33 @@ Public Module Input
         dgv.CurrentCell = dgv(0, row)
     End Sub
 End Module
+
+''' <summary>
+''' Exports through a form's Excel button into a temporary folder chosen in its folder dialog, and
+''' reads the file back.
+''' </summary>
+Public Module Export
+    Public Function Run(ByVal dialog As FolderBrowserDialog, ByVal button As Button, ByVal file As String, Optional ByVal shown As List(Of String) = Nothing) As NPOI.SS.UserModel.ISheet
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "caldavio-export")
+        IO.Directory.CreateDirectory(folder)
+        Dim path = IO.Path.Combine(folder, file)
+        IO.File.Delete(path)
+        dialog.SelectedPath = folder
+        Dim texts = UI.Messages(Sub() button.PerformClick())
+        If shown IsNot Nothing Then shown.AddRange(texts)
+        Using fs = IO.File.OpenRead(path)
+            Return New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Repaints the grid and returns the second background colour each data row was given.
+    ''' </summary>
+    Public Function RowColours(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView) As Dictionary(Of Integer, Drawing.Color)
+        Dim colours As New Dictionary(Of Integer, Drawing.Color)
+        AddHandler view.RowStyle, Sub(s, e) colours(e.RowHandle) = e.Appearance.BackColor2
+        view.GridControl.Refresh()
+        Application.DoEvents()
+        Return colours
+    End Function
+End Module
