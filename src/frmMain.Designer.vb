@@ -49,12 +49,17 @@ Partial Class frmMain
         Me.mnuCongno = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuCNTonghop = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuChonKH = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuImport = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuKhachhangImport = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNhanvienImport = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSanphamImport = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuTonkhoImport = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuMain.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuMain
         '
-        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc, Me.mnuKho, Me.mnuBaocao, Me.mnuCongno})
+        Me.MenuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHethong, Me.mnuDanhmuc, Me.mnuKho, Me.mnuBaocao, Me.mnuCongno, Me.mnuImport})
         Me.MenuMain.Name = "MenuMain"
         '
         'mnuHethong
@@ -217,6 +222,32 @@ Partial Class frmMain
         Me.mnuChonKH.Name = "mnuChonKH"
         Me.mnuChonKH.Text = "Chọn khách hàng công nợ"
         '
+        'mnuImport
+        '
+        Me.mnuImport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuKhachhangImport, Me.mnuNhanvienImport, Me.mnuSanphamImport, Me.mnuTonkhoImport})
+        Me.mnuImport.Name = "mnuImport"
+        Me.mnuImport.Text = "Import"
+        '
+        'mnuKhachhangImport
+        '
+        Me.mnuKhachhangImport.Name = "mnuKhachhangImport"
+        Me.mnuKhachhangImport.Text = "Import khách hàng"
+        '
+        'mnuNhanvienImport
+        '
+        Me.mnuNhanvienImport.Name = "mnuNhanvienImport"
+        Me.mnuNhanvienImport.Text = "Import nhân viên"
+        '
+        'mnuSanphamImport
+        '
+        Me.mnuSanphamImport.Name = "mnuSanphamImport"
+        Me.mnuSanphamImport.Text = "Import sản phẩm"
+        '
+        'mnuTonkhoImport
+        '
+        Me.mnuTonkhoImport.Name = "mnuTonkhoImport"
+        Me.mnuTonkhoImport.Text = "Cập nhật tồn kho"
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -266,4 +297,9 @@ Partial Class frmMain
     Friend WithEvents mnuCongno As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCNTonghop As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuChonKH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKhachhangImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNhanvienImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSanphamImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTonkhoImport As System.Windows.Forms.ToolStripMenuItem
 End Class

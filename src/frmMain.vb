@@ -132,6 +132,22 @@ Public Class frmMain
         MsgBox(frmChonKH.MaKH & " - " & frmChonKH.TenKH, MsgBoxStyle.Information, "Chọn khách hàng")
     End Sub
 
+    Private Sub mnuKhachhangImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKhachhangImport.Click
+        OpenChild(New frmKhachhangImport)
+    End Sub
+
+    Private Sub mnuNhanvienImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNhanvienImport.Click
+        OpenChild(New frmNhanvienImport)
+    End Sub
+
+    Private Sub mnuSanphamImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSanphamImport.Click
+        OpenChild(New frmSanphamImport)
+    End Sub
+
+    Private Sub mnuTonkhoImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTonkhoImport.Click
+        OpenChild(New frmTonkhoImport)
+    End Sub
+
     Private Sub mnuThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuThoat.Click
         Me.Close()
     End Sub

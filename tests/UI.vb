@@ -210,3 +210,47 @@ Public Module Export
         Return colours
     End Function
 End Module
+
+''' <summary>
+''' Writes a workbook for the imports: a sheet with a header row and data rows (Nothing leaves a
+''' cell empty, a Date gets a date format, numbers are numeric cells), and picks it in a form's
+''' file dialog.
+''' </summary>
+Public Module Sheets
+    Public Function Write(ByVal sheetName As String, ByVal header As String(), ByVal ParamArray rows()() As Object) As String
+        Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook
+        Dim sheet = book.CreateSheet(sheetName)
+        Dim dateStyle = book.CreateCellStyle()
+        dateStyle.DataFormat = book.CreateDataFormat().GetFormat("dd/mm/yyyy")
+        Dim all = {CType(header, Object())}.Concat(rows).ToList()
+        For r = 0 To all.Count - 1
+            Dim row = sheet.CreateRow(r)
+            For c = 0 To all(r).Length - 1
+                Dim value = all(r)(c)
+                If value Is Nothing Then Continue For
+                Dim cell = row.CreateCell(c)
+                If TypeOf value Is Date Then
+                    cell.SetCellValue(CDate(value))
+                    cell.CellStyle = dateStyle
+                ElseIf IsNumeric(value) AndAlso Not TypeOf value Is String Then
+                    cell.SetCellValue(CDbl(value))
+                Else
+                    cell.SetCellValue(CStr(value))
+                End If
+            Next
+        Next
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "caldavio-" & sheetName & ".xls")
+        Using fs = IO.File.Create(path)
+            book.Write(fs)
+        End Using
+        Return path
+    End Function
+
+    ''' <summary>
+    ''' Clicks the form's file button with the file dialog's name set to path.
+    ''' </summary>
+    Public Sub Choose(ByVal dialog As OpenFileDialog, ByVal button As Button, ByVal path As String)
+        dialog.FileName = path
+        UI.Messages(Sub() button.PerformClick(), DialogResult.Cancel)
+    End Sub
+End Module
