@@ -53,7 +53,7 @@ Public Class frmChonSanpham
         Chon()
     End Sub
 
-    Private Sub GridData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Griddata.KeyDown
         If e.KeyCode = Keys.Enter Then
             Chon()
             e.Handled = True

@@ -59,7 +59,7 @@ Public Class frmSanphamImport
                 Return False
             ElseIf Convert.IsDBNull(GridData.GetRow(i).Cells("Nhansp").Value) Then
                 MessageBox.Show("Nhãn hàng không đúng", "Lỗi nhãn hàng", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                GridData.CurrentColumn = GridData.RootTable.Columns("Nhanhang")
+                GridData.CurrentColumn = GridData.RootTable.Columns("Nhansp")
                 GridData.Focus()
                 Return False
             ElseIf Convert.IsDBNull(GridData.GetRow(i).Cells("Tensp").Value) Then

@@ -36,7 +36,7 @@ Public Class SanphamTests
                    Dim shown = UI.Dialog(Of frmChonSanpham)(Sub() UI.Open("Chọn sản phẩm"),
                        Sub(f)
                            Assert.Equal(1, f.Griddata.RowCount)
-                           f.btnSelect.PerformClick()
+                           Input.Key(f.Grid1.Controls.OfType(Of DataGridView).First(), Keys.Enter)
                        End Sub)
                    Assert.Equal("SP01|Nước suối 500ml|Chai|5000", frmChonSanpham.MaSP & "|" & frmChonSanpham.TenSP & "|" & frmChonSanpham.DVT & "|" & frmChonSanpham.Dongia)
                    Assert.Equal({"SP01 - Nước suối 500ml (Chai, 5,000)"}, shown)

@@ -253,6 +253,10 @@ Namespace DevExpress.XtraGrid
             If View IsNot Nothing Then View.RaiseDoubleClick(e)
             OnDoubleClick(e)
         End Sub
+
+        Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Grid.KeyDown
+            If View IsNot Nothing Then View.RaiseKeyDown(e)
+        End Sub
     End Class
 
 End Namespace
@@ -367,6 +371,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Event RowStyle(ByVal sender As Object, ByVal e As RowStyleEventArgs)
         Public Event DoubleClick As EventHandler
+        Public Event KeyDown As KeyEventHandler
 
         Public ReadOnly Property RowCount As Integer
             Get
@@ -401,6 +406,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub RaiseDoubleClick(ByVal e As EventArgs)
             RaiseEvent DoubleClick(Me, e)
+        End Sub
+
+        Friend Sub RaiseKeyDown(ByVal e As KeyEventArgs)
+            RaiseEvent KeyDown(Me, e)
         End Sub
 
         ' A view with no designed columns shows every field of the table it is given.
