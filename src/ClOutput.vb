@@ -16,7 +16,7 @@ Public Class ClOutput
     ''' The brands (Nhansp) for the product picker's lookup.
     ''' </summary>
     Public Function GetSanphamS() As DataSet
-        Return SqlDataAccess.GetDataSet("SELECT DISTINCT NhanSP AS Nhansp FROM Sanpham WHERE NhanSP IS NOT NULL ORDER BY NhanSP")
+        Return New ClMaster().GetSanphamS()
     End Function
 
     ''' <summary>
