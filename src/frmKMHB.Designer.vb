@@ -18,6 +18,7 @@ Partial Class frmKMHB
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.grpFooter = New Janus.Windows.EditControls.UIGroupBox()
+        Me.btnOK = New Janus.Windows.EditControls.UIButton()
         Me.btnClose = New Janus.Windows.EditControls.UIButton()
         Me.GridData = New Janus.Windows.GridEX.GridEX()
         Me.grpFooter.SuspendLayout()
@@ -25,15 +26,23 @@ Partial Class frmKMHB
         '
         'grpFooter
         '
+        Me.grpFooter.Controls.Add(Me.btnOK)
         Me.grpFooter.Controls.Add(Me.btnClose)
         Me.grpFooter.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.grpFooter.FrameStyle = Janus.Windows.EditControls.FrameStyle.None
         Me.grpFooter.Name = "grpFooter"
         Me.grpFooter.Size = New System.Drawing.Size(640, 41)
         '
+        'btnOK
+        '
+        Me.btnOK.Location = New System.Drawing.Point(8, 6)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(95, 28)
+        Me.btnOK.Text = "Chuyển"
+        '
         'btnClose
         '
-        Me.btnClose.Location = New System.Drawing.Point(8, 6)
+        Me.btnClose.Location = New System.Drawing.Point(109, 6)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(95, 28)
         Me.btnClose.Text = "Đóng"
@@ -57,6 +66,7 @@ Partial Class frmKMHB
 
     End Sub
     Friend WithEvents grpFooter As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents btnOK As Janus.Windows.EditControls.UIButton
     Friend WithEvents btnClose As Janus.Windows.EditControls.UIButton
     Friend WithEvents GridData As Janus.Windows.GridEX.GridEX
 End Class

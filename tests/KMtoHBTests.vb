@@ -46,25 +46,38 @@ Public Class KMtoHBTests
     End Sub
 
     <Fact>
-    Public Sub BatchConversionOpensAfterTheLockCode()
-        Seed()
+    Public Sub BatchConversionBehindTheLockCodeConvertsAllPromotionalStock()
+        Db.Fresh()
+        Db.Exec("INSERT INTO Sanpham (MaSP, TenSP, DVT, Gia) VALUES ('SP001', 'Nước suối', 'Chai', 5000), ('SP002', 'Nước ngọt', 'Lon', 12000)")
+        Db.Exec("INSERT INTO Tonkho (MaSP, TonCK, TonHB, TonKM, TonTU) VALUES ('SP001', 14, 10, 4, 0), ('SP002', 8, 6, 2, 0)")
         UI.Run(Sub()
-                   Dim opened As frmKMHB = Nothing
+                   Dim codes As New Queue(Of String)({"sai", "123456"})
+                   Dim opened As New List(Of frmKMHB)
                    UI.WithDialogs(Sub(d)
                                       If TypeOf d Is frmKMtoHB Then
                                           Dim f = CType(d, frmKMtoHB)
-                                          f.UiButton1.PerformClick()
-                                          opened = Application.OpenForms.OfType(Of frmKMHB).FirstOrDefault()
+                                          For Each code In codes.ToList()
+                                              f.UiButton1.PerformClick()
+                                              opened.Add(Application.OpenForms.OfType(Of frmKMHB).FirstOrDefault())
+                                          Next
                                           f.Close()
                                       ElseIf TypeOf d Is frmLock Then
                                           Dim l = CType(d, frmLock)
-                                          l.txtPass1.Text = "123456"
+                                          l.txtPass1.Text = codes.Dequeue()
                                           l.btnOk.PerformClick()
+                                          If l.Visible Then l.Close()
+                                      Else
+                                          d.DialogResult = DialogResult.OK
                                       End If
                                   End Sub, Sub() UI.Open("Chuyển hàng KM thành hàng bán"))
-                   Assert.NotNull(opened)
-                   Assert.Equal("SP01", opened.GridData.GetRow(0).Cells("MaSP").Value)
-                   opened.Close()
+                   Assert.Null(opened(0))
+                   Dim kmhb = opened(1)
+                   Assert.Equal(2, kmhb.GridData.RowCount)
+                   Assert.Equal({"Đã chuyển đổi thành công"}, UI.Messages(Sub() kmhb.btnOK.PerformClick()))
+                   Assert.Equal(0, kmhb.GridData.RowCount)
+                   kmhb.Close()
                End Sub)
+        Assert.Equal("SP001 14 0,SP002 8 0", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', MaSP, TonHB, TonKM) ORDER BY MaSP) FROM Tonkho"))
+        Assert.Equal("SP001 4 KX,SP001 -4 KB,SP002 2 KX,SP002 -2 KB", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', MaSP, Soluong, Loai) ORDER BY ID) FROM KMHB WHERE Ngay = LAST_DAY(CURDATE())"))
     End Sub
 End Class

@@ -87,6 +87,35 @@ Public Class XuatkhoTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EachSlipWindowPrintsAndDeletesItsOwnSlip()
+        Seed()
+        UI.Run(Sub()
+                   Dim frm = CType(UI.Open("Danh sách xuất kho"), frmDSXuatkho)
+                   Dim slips As New List(Of frmDSXuatkhoEdit)
+                   For i = 0 To 1
+                       Input.SelectRow(frm.GridData, i)
+                       frm.btnOpen.PerformClick()
+                       slips.Add(CType(UI.Main().ActiveMdiChild, frmDSXuatkhoEdit))
+                   Next
+                   Dim printed As New List(Of String)
+                   For Each slip In slips
+                       UI.Dialog(Of inphieu)(Sub() slip.btnPrint.PerformClick(),
+                           Sub(f) printed.Add(CStr(CType(f.ReportViewer1.Controls("Rows"), DataGridView).Rows(0).Cells("MaXK").Value)))
+                   Next
+                   Assert.Equal({"XK01", "XK02"}, printed)
+                   UI.Dialog(Of frmDSXuatkhoDelete)(Sub() slips(0).btnDelete.PerformClick(),
+                       Sub(f)
+                           f.optDeleteAll.Checked = True
+                           f.btnOk.PerformClick()
+                       End Sub)
+                   Assert.True(slips(0).IsDisposed)
+                   Assert.False(slips(1).IsDisposed)
+               End Sub)
+        Assert.Equal("XK02,XK03", Db.Scalar("SELECT GROUP_CONCAT(MaXK ORDER BY MaXK) FROM Xuatkho"))
+        Assert.Equal("14 20", Db.Scalar("SELECT GROUP_CONCAT(TonCK ORDER BY MaSP SEPARATOR ' ') FROM Tonkho"))
+    End Sub
+
     Private Shared Sub DeleteSlip(ByVal steps As Action(Of frmDSXuatkhoDelete), Optional ByVal shown As List(Of String) = Nothing)
         UI.Run(Sub()
                    Dim frm = CType(UI.Open("Danh sách xuất kho"), frmDSXuatkho)
