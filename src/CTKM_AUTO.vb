@@ -32,6 +32,9 @@ Public Class CTKM_AUTO
         txtCTKM.DataSource = objCT.GetCTKMss.Tables(0)
         txtCTKM.DisplayMember = "Mact"
         txtCTKM.ValueMember = "Mact"
+        txtLoaict.DataSource = objCT.GetLoaiCT.Tables(0)
+        txtLoaict.DisplayMember = "Diengiai"
+        txtLoaict.ValueMember = "LoaiCT"
     End Sub
 
     ''' <summary>

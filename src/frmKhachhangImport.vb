@@ -59,8 +59,8 @@ Public Class frmKhachhangImport
                     Dim i As Integer
                     iRowCount = GridData.RowCount
                     For i = 0 To iRowCount - 1
-                        Phuong = IIf(String.IsNullOrEmpty(GridData.GetRow(i).Cells.Item("Phuong").Value), " ", GridData.GetRow(i).Cells.Item("Phuong").Value)
-                        Quan = IIf(String.IsNullOrEmpty(GridData.GetRow(i).Cells.Item("Quan").Value), " ", GridData.GetRow(i).Cells.Item("Quan").Value)
+                        Phuong = NotNull(GridData.GetRow(i).Cells.Item("Phuong").Value, " ")
+                        Quan = NotNull(GridData.GetRow(i).Cells.Item("Quan").Value, " ")
                         Email = NotNull(GridData.GetRow(i).Cells.Item("Email").Value, " ")
                         Masothue = NotNull(GridData.GetRow(i).Cells.Item("Masothue").Value, " ")
                         loai_kh = NotNull(GridData.GetRow(i).Cells.Item("LoaiKH").Value, "Le")
@@ -106,8 +106,8 @@ Public Class frmKhachhangImport
                 Dim i As Integer
                 iRowCount = GridData.RowCount
                 For i = 0 To iRowCount - 1
-                    Phuong = IIf(String.IsNullOrEmpty(GridData.GetRow(i).Cells.Item("Phuong").Value), " ", GridData.GetRow(i).Cells.Item("Phuong").Value)
-                    Quan = IIf(String.IsNullOrEmpty(GridData.GetRow(i).Cells.Item("Quan").Value), " ", GridData.GetRow(i).Cells.Item("Quan").Value)
+                    Phuong = NotNull(GridData.GetRow(i).Cells.Item("Phuong").Value, " ")
+                    Quan = NotNull(GridData.GetRow(i).Cells.Item("Quan").Value, " ")
                     Email = NotNull(GridData.GetRow(i).Cells.Item("Email").Value, " ")
                     Masothue = NotNull(GridData.GetRow(i).Cells.Item("Masothue").Value, " ")
                     loai_kh = NotNull(GridData.GetRow(i).Cells.Item("LoaiKH").Value, "Le")

@@ -63,11 +63,11 @@ Public Class CTKMTests
                    Dim list = CType(UI.Open("Chương trình KM"), frmCTKM)
                    UI.Dialog(Of CTKM_AUTO)(Sub() list.btnDetail.PerformClick(),
                        Sub(f)
-                           Assert.Equal("KM01|Mua nước tặng ly", f.txtMact.Text & "|" & f.txtTenct.Text)
+                           Assert.Equal("KM01|Mua nước tặng ly|Tặng hàng khuyến mãi", f.txtMact.Text & "|" & f.txtTenct.Text & "|" & f.txtLoaict.Text)
                            Assert.Equal(2, f.GridView1.RowCount)
                            Assert.Equal("SP03", f.GridView2.GetRowCellValue(0, "MaSP"))
                            f.txtCTKM.Value = "KM02"
-                           Assert.Equal("KM02|4", f.txtMact.Text & "|" & CDec(f.txtTyleCK.Value))
+                           Assert.Equal("KM02|4|Chiết khấu theo tỷ lệ %", f.txtMact.Text & "|" & CDec(f.txtTyleCK.Value) & "|" & f.txtLoaict.Text)
                            Assert.Equal(1, f.GridView1.RowCount)
                            Assert.Equal(0, f.GridView2.RowCount)
                        End Sub)

@@ -67,6 +67,15 @@ Public Class ImportTests
         Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM KhachhangNV")))
     End Sub
 
+    <Fact>
+    Public Sub KhachhangEmptyWardBecomesASpace()
+        Db.Fresh()
+        Dim row = KhachhangRow("KH000001", "Cửa hàng An", "SM-0001")
+        row(3) = Nothing
+        Assert.Equal({"Đã cập nhập thành công"}, ImportKhachhang(Sheets.Write("Khachhang", KhachhangHeader, row), DialogResult.OK))
+        Assert.Equal("| |", Db.Scalar("SELECT CONCAT('|', Phuong, '|') FROM Khachhang WHERE Makh = 'KH000001'"))
+    End Sub
+
     Private Shared ReadOnly NhanvienHeader As String() = {"Manv", "Hoten", "Ngaysinh", "Ngayvao", "Diachi", "Phuong", "Quan", "Thanhpho", "Phone", "Email"}
 
     Private Shared Function ImportNhanvien(ByVal file As String) As List(Of String)

@@ -132,6 +132,17 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub DoanhsoCTKMDoubleClickOnARowOpensSlipAndClosesCleanly()
+        Seed()
+        UI.Run(Sub()
+                   Dim frm = CType(UI.Open("Doanh số CTKM"), frmDoanhsoCTKM)
+                   Input.DoubleClickRow(CType(frm.GridControl.Controls(0), DataGridView), 0)
+                   Assert.True(frm.IsDisposed)
+                   Assert.Equal("Phiếu xuất kho XK01", UI.Main().ActiveMdiChild.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CongnoTonghopFiltersByCustomerAndOpensDetail()
         Seed()
         Db.Exec("INSERT INTO Congno (Ngay, MaKH, MaXK, Phatsinh, Thanhtoan) VALUES (CURDATE() - INTERVAL 10 DAY, 'KH000001', 'XK00', 20000, 0), (CURDATE(), 'KH000001', NULL, 0, 10000)")

@@ -46,6 +46,18 @@ Public Class SystemTests
     End Sub
 
     <Fact>
+    Public Sub ChukyShowsAYearPickedAgainAfterUnknownText()
+        Db.Fresh()
+        UI.Run(Sub()
+                   Dim frm = CType(UI.Open("Chu kỳ bán hàng"), frmSystemChuky)
+                   frm.txtNam.Text = "2019"
+                   Assert.Equal(0, frm.GridData.RowCount)
+                   frm.txtNam.SelectedIndex = 0
+                   Assert.Equal(12, frm.GridData.RowCount)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LockAcceptsOnlyTheCode()
         Db.Fresh()
         UI.Run(Sub()

@@ -175,6 +175,19 @@ Public Module Input
         Raise(target, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
+    ''' <summary>
+    ''' A double click in the middle of a grid row, as the window messages of two left clicks.
+    ''' </summary>
+    Public Sub DoubleClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        Dim r = grid.GetRowDisplayRectangle(row, True)
+        Dim at = New IntPtr((r.Y + r.Height \ 2) << 16 Or (r.X + r.Width \ 2))
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each msg In {&H201, &H202, &H203, &H202}
+            wndProc.Invoke(grid, {Message.Create(grid.Handle, msg, New IntPtr(If(msg = &H202, 0, 1)), at)})
+        Next
+        Application.DoEvents()
+    End Sub
+
     Public Sub SelectRow(ByVal grid As Janus.Windows.GridEX.GridEX, ByVal row As Integer)
         Dim dgv = CType(grid.Controls(0), DataGridView)
         dgv.CurrentCell = dgv(0, row)

@@ -249,9 +249,13 @@ Namespace DevExpress.XtraGrid
             OnClick(e)
         End Sub
 
+        ' Raised once the grid has finished its own mouse handling, since a handler may close the
+        ' form; a disposed control raises no more.
         Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Grid.DoubleClick
-            If View IsNot Nothing Then View.RaiseDoubleClick(e)
-            OnDoubleClick(e)
+            BeginInvoke(New Action(Sub()
+                                       If View IsNot Nothing Then View.RaiseDoubleClick(e)
+                                       If Not IsDisposed Then OnDoubleClick(e)
+                                   End Sub))
         End Sub
 
         Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Grid.KeyDown

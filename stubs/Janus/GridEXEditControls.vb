@@ -115,7 +115,8 @@ Namespace Janus.Windows.GridEX.EditControls
 
     ' Lists one row of the DataTable per item, shown by DisplayMember. Value is the ValueMember of
     ' the chosen row, Nothing while none is chosen or the text names no row. Text that matches a
-    ' row's display text chooses that row, and ValueChanged is raised whenever Value changes.
+    ' row's display text chooses that row, text matching none clears the selection, and ValueChanged is
+    ' raised whenever Value changes.
     Public Class MultiColumnCombo
         Inherits ComboBox
         Implements ISupportInitialize
@@ -247,7 +248,19 @@ Namespace Janus.Windows.GridEX.EditControls
             If m_Filling Then Return
             If m_Index >= 0 AndAlso m_Index < Items.Count AndAlso String.Compare(CStr(Items(m_Index)), Text, True) = 0 Then Return
             m_Index = FindRow(Text)
+            If m_Index < 0 AndAlso SelectedIndex >= 0 Then ClearSelection()
             CheckValue()
+        End Sub
+
+        ' Clears the base selection, keeping the typed text, so that picking that row again is a change.
+        Private Sub ClearSelection()
+            Dim typed As String = Text
+            Dim caret As Integer = SelectionStart
+            m_Filling = True
+            SelectedIndex = -1
+            Text = typed
+            SelectionStart = caret
+            m_Filling = False
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
