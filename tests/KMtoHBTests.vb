@@ -56,7 +56,7 @@ Public Class KMtoHBTests
                    UI.WithDialogs(Sub(d)
                                       If TypeOf d Is frmKMtoHB Then
                                           Dim f = CType(d, frmKMtoHB)
-                                          For Each code In codes.ToList()
+                                          For i = 1 To 2
                                               f.UiButton1.PerformClick()
                                               opened.Add(Application.OpenForms.OfType(Of frmKMHB).FirstOrDefault())
                                           Next

@@ -114,6 +114,7 @@ Public Class XuatkhoTests
                End Sub)
         Assert.Equal("XK02,XK03", Db.Scalar("SELECT GROUP_CONCAT(MaXK ORDER BY MaXK) FROM Xuatkho"))
         Assert.Equal("14 20", Db.Scalar("SELECT GROUP_CONCAT(TonCK ORDER BY MaSP SEPARATOR ' ') FROM Tonkho"))
+        Assert.Equal("XK02", Db.Scalar("SELECT GROUP_CONCAT(MaXK) FROM Congno"))
     End Sub
 
     Private Shared Sub DeleteSlip(ByVal steps As Action(Of frmDSXuatkhoDelete), Optional ByVal shown As List(Of String) = Nothing)

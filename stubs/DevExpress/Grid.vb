@@ -253,7 +253,7 @@ Namespace DevExpress.XtraGrid
         ' form; a disposed control raises no more.
         Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Grid.DoubleClick
             BeginInvoke(New Action(Sub()
-                                       If View IsNot Nothing Then View.RaiseDoubleClick(e)
+                                       If View IsNot Nothing AndAlso Not IsDisposed Then View.RaiseDoubleClick(e)
                                        If Not IsDisposed Then OnDoubleClick(e)
                                    End Sub))
         End Sub
