@@ -5,9 +5,10 @@ Public Class CTKM_AUTO
     Private Sub CTKM_AUTO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         objCT = New ClMaster
         Dim dt As DataTable = objCT.GetCTKMID(frmCTKM.idCTKM).Tables(0)
-        ' Throws when frmCTKM.idCTKM matches no row.
-        txtCTKM.Text = dt.Rows(0)("Mact")
         FillLoaiCT()
+        ' Set after FillLoaiCT, whose binding selects the first code. Throws when frmCTKM.idCTKM
+        ' matches no row.
+        txtCTKM.Text = dt.Rows(0)("Mact")
         FillData()
     End Sub
     Private Sub FillData()
@@ -58,16 +59,20 @@ Public Class CTKM_AUTO
         catDB.ActiveConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
                               strTargetDB
         Dim tblObj As New ADOX.Table
-        With tblObj
-            .Name = strLinkTblAs
-            .ParentCatalog = catDB
-            ' ParentCatalog must be set before this, because the Jet provider properties only
-            ' exist once the table belongs to a catalog.
-            .Properties("Jet OLEDB:Create Link").Value = True
-            .Properties("Jet OLEDB:Link Provider String").Value = strProviderString
-            .Properties("Jet OLEDB:Remote Table Name").Value = strLinkTbl
-        End With
-        catDB.Tables.Append(tblObj)
+        Try
+            With tblObj
+                .Name = strLinkTblAs
+                .ParentCatalog = catDB
+                ' ParentCatalog must be set before this, because the Jet provider properties only
+                ' exist once the table belongs to a catalog.
+                .Properties("Jet OLEDB:Create Link").Value = True
+                .Properties("Jet OLEDB:Link Provider String").Value = strProviderString
+                .Properties("Jet OLEDB:Remote Table Name").Value = strLinkTbl
+            End With
+            catDB.Tables.Append(tblObj)
+        Finally
+            catDB.ActiveConnection.Close()
+        End Try
         catDB = Nothing
     End Sub
 

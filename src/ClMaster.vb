@@ -63,11 +63,11 @@ Public Class ClMaster
     End Function
 
     ''' <summary>
-    ''' Fax holds the customer type ("Loại KH").
+    ''' Fax holds the customer type ("Loại KH"); a NgaySinh of Nothing is stored as NULL.
     ''' </summary>
     Public Sub InsertKhachhang(ByVal Makh As String, ByVal Tenkh As String, ByVal Diachi As String, ByVal Masothue As String, ByVal Phuong As String, ByVal Quan As String, ByVal Thanhpho As String, ByVal Phone As String, ByVal Fax As String, ByVal Email As String, ByVal CMND As String, ByVal NgaySinh As Date, ByVal Active As Boolean)
         SqlDataAccess.ExecuteNonQuery("INSERT INTO Khachhang (Makh, Tenkh, Diachi, Masothue, Phuong, Quan, Thanhpho, Phone, Fax, Email, CMND, NgaySinh, Active) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)", _
-            Makh, Tenkh, Diachi, Masothue, Phuong, Quan, Thanhpho, Phone, Fax, Email, CMND, NgaySinh.Date, If(Active, 1, 0))
+            Makh, Tenkh, Diachi, Masothue, Phuong, Quan, Thanhpho, Phone, Fax, Email, CMND, If(NgaySinh = Nothing, Nothing, CObj(NgaySinh.Date)), If(Active, 1, 0))
     End Sub
 
     ''' <summary>
@@ -79,11 +79,12 @@ Public Class ClMaster
     End Sub
 
     ''' <summary>
-    ''' Updates the customer with that ID; the code is not changed.
+    ''' Updates the customer with that ID; the code is not changed, and a NgaySinh of Nothing is
+    ''' stored as NULL.
     ''' </summary>
     Public Sub UpdateKhachhang(ByVal ID As Integer, ByVal Tenkh As String, ByVal Diachi As String, ByVal Masothue As String, ByVal Phuong As String, ByVal Quan As String, ByVal Thanhpho As String, ByVal Phone As String, ByVal Fax As String, ByVal Email As String, ByVal CMND As String, ByVal NgaySinh As Date, ByVal Active As Boolean)
         SqlDataAccess.ExecuteNonQuery("UPDATE Khachhang SET Tenkh = @p1, Diachi = @p2, Masothue = @p3, Phuong = @p4, Quan = @p5, Thanhpho = @p6, Phone = @p7, Fax = @p8, Email = @p9, CMND = @p10, NgaySinh = @p11, Active = @p12 WHERE ID = @p0", _
-            ID, Tenkh, Diachi, Masothue, Phuong, Quan, Thanhpho, Phone, Fax, Email, CMND, NgaySinh.Date, If(Active, 1, 0))
+            ID, Tenkh, Diachi, Masothue, Phuong, Quan, Thanhpho, Phone, Fax, Email, CMND, If(NgaySinh = Nothing, Nothing, CObj(NgaySinh.Date)), If(Active, 1, 0))
     End Sub
 
     Public Sub updateKhachhangmt(ByVal ID As Integer, ByVal Tenkh As String, ByVal Diachi As String, ByVal Masothue As String, ByVal Phuong As String, ByVal Quan As String, ByVal Thanhpho As String, ByVal Phone As String, ByVal Fax As String, ByVal Active As Boolean, ByVal chietkhau As Double, ByVal DcGiao As String, ByVal ckg As Boolean, ByVal Nguoimuhang As String)

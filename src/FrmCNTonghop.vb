@@ -11,7 +11,6 @@ Public Class frmCNTonghop
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnCongno()
     End Sub
 
     Private WithEvents frChonKhachhang As frmChonKhachhang
@@ -42,6 +41,7 @@ Public Class frmCNTonghop
     Private Sub ChonKhachhang()
         frChonKhachhang = New frmChonKhachhang
         frChonKhachhang.ShowDialog()
+        frChonKhachhang.Dispose()
     End Sub
 
     Private Sub txtTenKH_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTenKH.Click
@@ -81,6 +81,7 @@ Public Class frmCNTonghop
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         txtTenKH.Text = ""
         FillGrid(txtTuNgay.Value, txtDenNgay.Value)
+        Enablebtn()
     End Sub
 
 #End Region
@@ -100,6 +101,7 @@ Public Class frmCNTonghop
     Private Sub openCNTHCTiet()
         Dim Cntonghoctiet As New frmCNTonghopEdit
         Cntonghoctiet.ShowDialog()
+        Cntonghoctiet.Dispose()
     End Sub
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
@@ -148,10 +150,13 @@ Public Class frmCNTonghop
             sSavefile = FoldertoSave.SelectedPath & "\TonghopCongNo.xls"
             savepath = New FileStream(sSavefile, FileMode.Create, FileAccess.Write)
             swl.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-            GridDataExporter.Export(savepath)
-            savepath.Flush()
-            savepath.Close()
-            swl.Close()
+            Try
+                GridDataExporter.Export(savepath)
+                savepath.Flush()
+            Finally
+                savepath.Close()
+                swl.Close()
+            End Try
             MsgBox("Đã kết chuyển ra Excel, tên tập tin: TonghopCongNo", MsgBoxStyle.Information, "Thông báo")
         End If
     End Sub

@@ -5,9 +5,6 @@ Public Class frmBaophu
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        ' Closing also fires FormClosing, which raises btnBaophu again, so this button raises the
-        ' event twice.
-        RaiseEvent btnBaophu()
     End Sub
 
     Private Sub frmBaophu_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -17,10 +14,13 @@ Public Class frmBaophu
     Private Sub FillGrid(ByVal sTungay As Date, ByVal sDenngay As Date)
         Dim frm As frmStatus = New frmStatus
         frm.Show("Đang đọc dữ liệu, Vui lòng đợi trong giây lát...")
-        objBaophu = New ClReport
-        ' Only the first table of the result is bound to the pivot grid.
-        Me.GridData.DataSource = objBaophu.GetBaophu(sTungay, sDenngay).Tables(0)
-        frm.Close()
+        Try
+            objBaophu = New ClReport
+            ' Only the first table of the result is bound to the pivot grid.
+            Me.GridData.DataSource = objBaophu.GetBaophu(sTungay, sDenngay).Tables(0)
+        Finally
+            frm.Close()
+        End Try
     End Sub
 
     Private Sub frmBaophu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -48,10 +48,13 @@ Public Class frmCNTonghopEdit
                 filepath = FoldertoSave.SelectedPath & "\ChitietCongNo.xls"
                 fs = New FileStream(filepath, FileMode.Create, FileAccess.Write)
                 frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                GridDataExporter.Export(fs)
-                fs.Flush()
-                fs.Close()
-                frm.Close()
+                Try
+                    GridDataExporter.Export(fs)
+                    fs.Flush()
+                Finally
+                    fs.Close()
+                    frm.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: ChitietCongNo", MsgBoxStyle.Information, "Thông báo")
             End If
         Else

@@ -71,7 +71,7 @@ Public Class frmCTKMEdit
 
             ' The code must be 1 to 20 characters long. txtMact is set to upper case, so typed
             ' codes reach the duplicate check above in upper case.
-            If Trim(txtMact.TextLength) > 20 Or Trim(txtMact.TextLength) <= 0 Then
+            If Len(Trim(txtMact.Text)) > 20 Or Len(Trim(txtMact.Text)) <= 0 Then
                 MsgBox("Vui lòng nhập mã chương trình khuyến mãi.", MsgBoxStyle.Exclamation, "Warning")
                 txtMact.Focus()
                 Exit Sub
@@ -91,7 +91,7 @@ Public Class frmCTKMEdit
 
             If Len(txtNgaykt.Value) <= 0 Then
                 MsgBox("Vui lòng chọn ngày kết thúc.", MsgBoxStyle.Exclamation, "Warning")
-                txtNgaybd.Focus()
+                txtNgaykt.Focus()
                 Exit Sub
             End If
 

@@ -236,7 +236,7 @@ Partial Class frmChonSanpham
         Me.Griddata.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colMaSP, Me.colTenSP, Me.colNhanSP, Me.colOldItemcode, Me.mui, Me.Barcode, Me.colGia, Me.colTonKM, Me.colTonHB, Me.colTonCK})
         Me.Griddata.GridControl = Me.Grid1
         Me.Griddata.GroupFormat = ""
-        Me.Griddata.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "GTTONs", Me.colTonCK, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienhb", Me.colTonHB, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienkm", Me.colTonHB, " Sum={0:c2} ")})
+        Me.Griddata.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "GTTONs", Me.colTonCK, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienhb", Me.colTonHB, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienkm", Me.colTonKM, " Sum={0:c2} ")})
         Me.Griddata.Name = "Griddata"
         Me.Griddata.OptionsBehavior.AutoExpandAllGroups = True
         Me.Griddata.OptionsBehavior.Editable = False
@@ -254,7 +254,7 @@ Partial Class frmChonSanpham
         Me.colMaSP.Name = "colMaSP"
         Me.colMaSP.OptionsColumn.AllowEdit = False
         Me.colMaSP.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Contains
-        Me.colMaSP.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "MaSP", "(Tổng số SKU={0:c2})")})
+        Me.colMaSP.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "MaSP", "(Tổng số SKU={0})")})
         Me.colMaSP.Visible = True
         Me.colMaSP.VisibleIndex = 0
         Me.colMaSP.Width = 71

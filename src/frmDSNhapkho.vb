@@ -2,11 +2,10 @@ Public Class frmDSNhapkho
 
     Public Event btnDSNK()
     ''' <summary>
-    ''' Me.Close runs FormClosing, which raises btnDSNK too, so listeners may receive it twice.
+    ''' Me.Close runs FormClosing, which raises btnDSNK.
     ''' </summary>
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnDSNK()
     End Sub
 
     Private Sub frmDSNhapkho_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -55,10 +54,13 @@ Public Class frmDSNhapkho
                 ExcelFileDir = FoldertoSave.SelectedPath & "\" & "DulieuNhapkho.xls"
                 Dim Fs As System.IO.FileStream = New System.IO.FileStream(ExcelFileDir, IO.FileMode.Create, System.IO.FileAccess.Write)
                 objfrm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                GridDataExporter.Export(Fs)
-                Fs.Flush()
-                Fs.Close()
-                objfrm.Close()
+                Try
+                    GridDataExporter.Export(Fs)
+                    Fs.Flush()
+                Finally
+                    Fs.Close()
+                    objfrm.Close()
+                End Try
             End If
         Else
             MsgBox("Không có dữ liệu kết chuyển Excel", MsgBoxStyle.Information, "Thông báo")

@@ -7,8 +7,6 @@ Public Class frmDSXuatkho
     Private WithEvents frChonKhachhang As frmChonKhachhang
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        ' Me.Close also fires FormClosing, which raises btnDSXK too.
-        RaiseEvent btnDSXK()
     End Sub
     Private Sub frmDSXuatkho_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RaiseEvent btnDSXK()
@@ -97,6 +95,7 @@ Public Class frmDSXuatkho
         txtTenKH.Text = ""
         txtMaXK.Text = ""
         FillGrid(txtTuNgay.Value, txtDenNgay.Value)
+        Call Enablebtn(Me.txtTuNgay.Value, Me.txtDenNgay.Value)
     End Sub
 
     Private Sub txtTenKH_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTenKH.Click
@@ -111,6 +110,7 @@ Public Class frmDSXuatkho
     Private Sub ChonKhachhang()
         frChonKhachhang = New frmChonKhachhang
         frChonKhachhang.ShowDialog()
+        frChonKhachhang.Dispose()
     End Sub
     Private Sub RefreshMaKH() Handles frChonKhachhang.modeupdate
         ' Reads TenKH from frmChonKhachhang, not from the frChonKhachhang instance; the list is

@@ -17,7 +17,6 @@ Public Class frmDoanhsoCTKM
     Private WithEvents frDSXuatkhoEdit As frmDSXuatkhoEdit
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnDoanhsoCTKM()
     End Sub
 
     ''' <summary>
@@ -86,10 +85,13 @@ Public Class frmDoanhsoCTKM
                 Dim fDestinationFile As String = FoldertoSave.SelectedPath & "\Doanhso_CTKM.xls"
                 Dim stream As New FileStream(fDestinationFile, FileMode.Create, FileAccess.Write)
                 frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                GridControl.ExportToXls(stream)
-                stream.Flush()
-                stream.Close()
-                frm.Close()
+                Try
+                    GridControl.ExportToXls(stream)
+                    stream.Flush()
+                Finally
+                    stream.Close()
+                    frm.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: Doanhso_CTKM.xls", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Thông báo")
             End If
         Else
@@ -116,7 +118,7 @@ Public Class frmDoanhsoCTKM
         If GridView2.RowCount <> 0 Then
             ' The voucher id is set on frmDSXuatkhoEdit before openDSXuatkhoEdit creates the
             ' instance.
-            If Not (Trim(GridView2.GetDataRow(GridView2.GetSelectedRows(0))("MaXK")) = "") Then
+            If Not (IsDBNull(GridView2.GetDataRow(GridView2.GetSelectedRows(0))("MaXK")) OrElse Trim(GridView2.GetDataRow(GridView2.GetSelectedRows(0))("MaXK")) = "") Then
                 frmDSXuatkhoEdit.idDSMaXK = GridView2.GetDataRow(GridView2.GetSelectedRows(0))("MaXK")
                 openDSXuatkhoEdit()
             Else
@@ -129,9 +131,13 @@ Public Class frmDoanhsoCTKM
         End If
     End Sub
 
-    Private Sub GridView2_DoubleClick(sender As Object, e As System.EventArgs) Handles GridView2.DoubleClick
+    ''' <summary>
+    ''' Not bound to GridView2.DoubleClick: a double click on the grid raises the view's event and
+    ''' the control's, and GridControl_DoubleClick alone opens the slip.
+    ''' </summary>
+    Private Sub GridView2_DoubleClick(sender As Object, e As System.EventArgs)
         If GridView2.RowCount <> 0 Then
-            If Not (String.IsNullOrEmpty(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK")) Or GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK") Is Nothing) Then
+            If Not (IsDBNull(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK")) OrElse String.IsNullOrEmpty(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK")) OrElse GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK") Is Nothing) Then
                 frmDSXuatkhoEdit.idDSMaXK = GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK").ToString
                 openDSXuatkhoEdit()
             Else
@@ -145,7 +151,7 @@ Public Class frmDoanhsoCTKM
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         If GridView2.RowCount <> 0 Then
-            If Not (String.IsNullOrEmpty(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK")) Or GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK") Is Nothing) Then
+            If Not (IsDBNull(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK")) OrElse String.IsNullOrEmpty(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK")) OrElse GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK") Is Nothing) Then
                 frmDSXuatkhoEdit.idDSMaXK = GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MaXK").ToString
                 openDSXuatkhoEdit()
             Else

@@ -2,7 +2,6 @@ Public Class frmDraft
     Event btnDraft()
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnDraft()
     End Sub
     Private Sub frmDraft_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Every close raises btnDraft, including one started by btnClose.
@@ -15,10 +14,13 @@ Public Class frmDraft
     Private Sub FillGrid(ByVal sTungay As Date, ByVal sDenngay As Date)
         Dim frm As New frmStatus
         frm.Show("Đang đọc dữ liệu, Vui lòng đợi trong giây lát...")
-        objDraft = New ClReport
-        GridData.DataSource = objDraft.GetTonghop(sTungay, sDenngay).Tables(0)
-        lblTS.Text = CType(GridData.RecordCount, String)
-        frm.Close()
+        Try
+            objDraft = New ClReport
+            GridData.DataSource = objDraft.GetTonghop(sTungay, sDenngay).Tables(0)
+            lblTS.Text = CType(GridData.RecordCount, String)
+        Finally
+            frm.Close()
+        End Try
     End Sub
     Private Sub frmDraft_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim objChuky As New ClOutput
@@ -51,10 +53,13 @@ Public Class frmDraft
                 strFileName = FoldertoSave.SelectedPath + "\DulieuXuatkhoChitiet.xls"
                 Dim Stream As New IO.FileStream(strFileName, IO.FileMode.Create, IO.FileAccess.Write)
                 frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                GridDataExporter.Export(Stream)
-                Stream.Flush()
-                Stream.Close()
-                frm.Close()
+                Try
+                    GridDataExporter.Export(Stream)
+                    Stream.Flush()
+                Finally
+                    Stream.Close()
+                    frm.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: DulieuXuatkhoChitiet.xls", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Thông báo")
             End If
         Else

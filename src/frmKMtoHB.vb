@@ -128,6 +128,7 @@ Public Class frmKMtoHB
     Private Sub UiButton1_Click(sender As System.Object, e As System.EventArgs) Handles UiButton1.Click
         frLock = New frmLock
         frLock.ShowDialog()
+        frLock.Dispose()
         ' Reads lockpw from frmLock, not from the frLock instance.
         If frmLock.lockpw = True Then
             frKMHB = New frmKMHB

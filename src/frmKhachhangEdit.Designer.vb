@@ -134,6 +134,7 @@ Partial Class frmKhachhangEdit
         Me.txtNgaysinh.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.txtNgaysinh.Location = New System.Drawing.Point(625, 167)
         Me.txtNgaysinh.Name = "txtNgaysinh"
+        Me.txtNgaysinh.ShowCheckBox = True
         Me.txtNgaysinh.Size = New System.Drawing.Size(144, 22)
         Me.txtNgaysinh.TabIndex = 11
         Me.txtNgaysinh.Value = New Date(2010, 7, 6, 0, 0, 0, 0)

@@ -67,7 +67,7 @@ Public Class frmKhachhangEdit
         objKhachhang = New ClMaster
         ' The code must be 1 to 8 characters long. FillMakh builds exactly 8 (2-character prefix
         ' plus 6-digit suffix), so a generated code always passes.
-        If Trim(txtMakh.TextLength) > 8 Or Trim(txtMakh.TextLength) <= 0 Then
+        If Len(Trim(txtMakh.Text)) > 8 Or Len(Trim(txtMakh.Text)) <= 0 Then
             MsgBox("Vui lòng nhập mã khách hàng.", MsgBoxStyle.Exclamation, "Warning")
             txtMakh.Focus()
             Exit Sub
@@ -92,19 +92,19 @@ Public Class frmKhachhangEdit
                 txtMakh.Focus()
                 Exit Sub
             ElseIf cn = "MT" Then
-                objKhachhang.InsertKhachhangmt(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, IIf(txtActive.Checked = True, True, False), txtdc.Text, txtdcgh.Text, IIf(ckg.Checked = True, True, False), txtmuahang.Text)
+                objKhachhang.InsertKhachhangmt(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, IIf(txtActive.Checked = True, True, False), IIf(IsNumeric(txtdc.Text), txtdc.Text, 0), txtdcgh.Text, IIf(ckg.Checked = True, True, False), txtmuahang.Text)
             Else
-                objKhachhang.InsertKhachhang(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, txtEmail.Text, txtCMND.Text, txtNgaysinh.Value, IIf(txtActive.Checked = True, True, False))
+                objKhachhang.InsertKhachhang(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, txtEmail.Text, txtCMND.Text, IIf(txtNgaysinh.Checked, txtNgaysinh.Value, Nothing), IIf(txtActive.Checked = True, True, False))
             End If
             ' The last six characters of the code are read as a number and one more is stored as
-            ' the next code, e.g. "AB000123" passes 124. This only works if those six characters
-            ' are digits.
-            objKhachhang.UpdateMakh(CDbl(Microsoft.VisualBasic.Right(txtMakh.Text, 6)) + 1)
+            ' the next code, e.g. "AB000123" passes 124. A code that does not end in a number
+            ' leaves the next code as it is.
+            If IsNumeric(Microsoft.VisualBasic.Right(txtMakh.Text, 6)) Then objKhachhang.UpdateMakh(CDbl(Microsoft.VisualBasic.Right(txtMakh.Text, 6)) + 1)
         Else
             If cn = "MT" Then
-                objKhachhang.updateKhachhangmt(frmKhachhang.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, IIf(txtActive.Checked = True, True, False), txtdc.Text, txtdcgh.Text, IIf(ckg.Checked = True, True, False), txtmuahang.Text)
+                objKhachhang.updateKhachhangmt(frmKhachhang.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, IIf(txtActive.Checked = True, True, False), IIf(IsNumeric(txtdc.Text), txtdc.Text, 0), txtdcgh.Text, IIf(ckg.Checked = True, True, False), txtmuahang.Text)
             Else
-                objKhachhang.UpdateKhachhang(frmKhachhang.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, txtEmail.Text, txtCMND.Text, txtNgaysinh.Value, IIf(txtActive.Checked = True, True, False))
+                objKhachhang.UpdateKhachhang(frmKhachhang.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, CStr(txtThanhpho.Value), txtPhone.Text, txtFax.Text, txtEmail.Text, txtCMND.Text, IIf(txtNgaysinh.Checked, txtNgaysinh.Value, Nothing), IIf(txtActive.Checked = True, True, False))
             End If
         End If
         frmKhachhang.modenew = False
@@ -142,6 +142,8 @@ Public Class frmKhachhangEdit
         End If
         If frmKhachhang.modenew = False Then
             FillData()
+            ' The update goes by idKH and does not write the code, so it is not editable.
+            txtMakh.Enabled = False
             Exit Sub
         Else
             FillMakh()
@@ -208,15 +210,17 @@ Public Class frmKhachhangEdit
         txtTenkh.Text = CStr(table.Rows(0).Item("Tenkh"))
         txtDiachi.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Diachi")) = True, "", table.Rows(0).Item("Diachi")))
         txtPhuong.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Phuong")) = True, "", table.Rows(0).Item("Phuong")))
-        txtQuan.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Quan")) = True, "", table.Rows(0).Item("Quan")))
+        ' The province goes first: setting it reloads the district list, which clears the district.
         txtThanhpho.Value = (IIf(Convert.IsDBNull(table.Rows(0).Item("Thanhpho")) = True, "", table.Rows(0).Item("Thanhpho")))
+        txtQuan.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Quan")) = True, "", table.Rows(0).Item("Quan")))
         txtPhone.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Phone")) = True, "", table.Rows(0).Item("Phone")))
         txtFax.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Fax")) = True, "", table.Rows(0).Item("Fax")))
 
         txtEmail.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("Email")) = True, "", table.Rows(0).Item("Email")))
         txtCMND.Text = CStr(IIf(Convert.IsDBNull(table.Rows(0).Item("CMND")) = True, "", table.Rows(0).Item("CMND")))
-        ' A missing birth date shows today's date, which is then saved on the next update.
+        ' A missing birth date shows today's date unticked, and stays missing unless it is ticked.
         txtNgaysinh.Value = CDate(IIf(Convert.IsDBNull(table.Rows(0).Item("NgaySinh")) = True, Now, table.Rows(0).Item("NgaySinh")))
+        txtNgaysinh.Checked = Not Convert.IsDBNull(table.Rows(0).Item("NgaySinh"))
 
         txtActive.Checked = IIf(table.Rows(0).Item("Active") = True, True, False)
 

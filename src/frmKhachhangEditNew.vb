@@ -71,7 +71,7 @@ Public Class frmKhachhangEditNew
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
         objKhachhang = New ClMaster
         ' The code must be 1 to 8 characters long.
-        If CDbl(Trim(txtMakh.TextLength)) > 8 Or CDbl(Trim(txtMakh.TextLength)) <= 0 Then
+        If Len(Trim(txtMakh.Text)) > 8 Or Len(Trim(txtMakh.Text)) <= 0 Then
             MsgBox("Vui lòng nhập mã khách hàng.", MsgBoxStyle.Exclamation, "Warning")
             txtMakh.Focus()
         ElseIf txtTenkh.Text = "" Then
@@ -93,23 +93,25 @@ Public Class frmKhachhangEditNew
                     Exit Sub
                 End If
                 ' cn comes from frmDMSEdit_Load. Only the MT branch sends buyer, delivery address,
-                ' discount and ckg. The other branch passes two empty strings and Now in their
+                ' discount and ckg. The other branch inserts two empty strings and Now in their
                 ' place.
                 If cn = "MT" Then
-                    objKhachhang.InsertKhachhangmt(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, IIf(txtActive.Checked, -1, 0), CDbl(txtdc.Text), txtdcgh.Text, IIf(ckg.Checked, -1, 0), txtmuahang.Text)
+                    objKhachhang.InsertKhachhangmt(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, IIf(txtActive.Checked, -1, 0), CDbl(IIf(IsNumeric(txtdc.Text), txtdc.Text, 0)), txtdcgh.Text, IIf(ckg.Checked, -1, 0), txtmuahang.Text)
                 Else
                     objKhachhang.InsertKhachhang(txtMakh.Text, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, "", "", Now, IIf(txtActive.Checked, -1, 0))
                 End If
 
 
-                ' Precondition: the code ends in six digits. For "AB000123", 123 + 1 = 124 is
-                ' passed, and this runs only after a new customer is inserted.
-                objKhachhang.UpdateMakh(CDbl(Microsoft.VisualBasic.Right(txtMakh.Text, 6)) + 1)
+                ' For "AB000123", 123 + 1 = 124 is passed, and this runs only after a new customer
+                ' is inserted; a code that does not end in a number leaves the next code as it is.
+                If IsNumeric(Microsoft.VisualBasic.Right(txtMakh.Text, 6)) Then objKhachhang.UpdateMakh(CDbl(Microsoft.VisualBasic.Right(txtMakh.Text, 6)) + 1)
             Else
                 If cn = "MT" Then
-                    objKhachhang.updateKhachhangmt(frmDMS.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, IIf(txtActive.Checked, -1, 0), CDbl(txtdc.Text), txtdcgh.Text, IIf(ckg.Checked, -1, 0), txtmuahang.Text)
+                    objKhachhang.updateKhachhangmt(frmDMS.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, IIf(txtActive.Checked, -1, 0), CDbl(IIf(IsNumeric(txtdc.Text), txtdc.Text, 0)), txtdcgh.Text, IIf(ckg.Checked, -1, 0), txtmuahang.Text)
                 Else
-                    objKhachhang.UpdateKhachhang(frmDMS.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, "", "", Now, IIf(txtActive.Checked, -1, 0))
+                    ' This form has no email, ID card or birth date fields, so the stored ones are kept.
+                    Dim stored As DataRow = objKhachhang.GetKhachhangID(frmDMS.idKH).Tables(0).Rows(0)
+                    objKhachhang.UpdateKhachhang(frmDMS.idKH, txtTenkh.Text, txtDiachi.Text, txtMasothue.Text, txtPhuong.Text, txtQuan.Text, txtThanhpho.Value, txtPhone.Text, txtFax.Text, stored("Email").ToString, stored("CMND").ToString, IIf(IsDBNull(stored("NgaySinh")), Nothing, stored("NgaySinh")), IIf(txtActive.Checked, -1, 0))
                 End If
             End If
             ' modenew is cleared before listeners are told, and the form closes only after a
@@ -150,6 +152,8 @@ Public Class frmKhachhangEditNew
         End If
         If frmDMS.modenew = False Then
             FillData()
+            ' The update goes by idKH and does not write the code, so it is not editable.
+            txtMakh.Enabled = False
         Else
             FillMakh()
         End If
@@ -214,9 +218,10 @@ Public Class frmKhachhangEditNew
         txtTenkh.Text = tableid.Rows(0).Item("Tenkh")
         txtDiachi.Text = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Diachi")), "", tableid.Rows(0).Item("Diachi"))
         txtPhuong.Text = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Phuong")), "", tableid.Rows(0).Item("Phuong"))
-        txtQuan.Text = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Quan")), "", tableid.Rows(0).Item("Quan"))
-        ' Setting the city raises ValueChanged, which reloads the district list through Fillquan.
+        ' Setting the city raises ValueChanged, which reloads the district list through Fillquan,
+        ' so the district is set after it.
         txtThanhpho.Value = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Thanhpho")), "", tableid.Rows(0).Item("Thanhpho"))
+        txtQuan.Text = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Quan")), "", tableid.Rows(0).Item("Quan"))
         txtPhone.Text = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Phone")), "", tableid.Rows(0).Item("Phone"))
         txtFax.Text = IIf(System.Convert.IsDBNull(tableid.Rows(0).Item("Fax")), "", tableid.Rows(0).Item("Fax"))
         ' Active and ckg are stored as -1 for checked, the same value the save writes.

@@ -12,7 +12,6 @@ Public Class frmKhachhangImport
     Dim objKH As ClMaster
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnImportKH()
     End Sub
 
 
@@ -47,14 +46,63 @@ Public Class frmKhachhangImport
             Dim frm As frmStatus = New frmStatus()
             frm.Show("Đang xử lý , Vui lòng đợi trong giây lát...")
 
-            If objKH.CheckKhachhang() > 0 Then
-                Dim dlgResult = MessageBox.Show("Đã có khách hàng rồi, bán có muốn Import ", _
-                                                        "Thông báo import", MessageBoxButtons.YesNo)
-                If (dlgResult = DialogResult.No) Then
-                ElseIf (dlgResult = DialogResult.Yes) Then
-                    Dim k As Integer
-                    k = objKH.khoakhachang()
+            Try
+                If objKH.CheckKhachhang() > 0 Then
+                    Dim dlgResult = MessageBox.Show("Đã có khách hàng rồi, bán có muốn Import ", _
+                                                            "Thông báo import", MessageBoxButtons.YesNo)
+                    If (dlgResult = DialogResult.No) Then
+                        Exit Sub
+                    ElseIf (dlgResult = DialogResult.Yes) Then
+                        Dim k As Integer
+                        k = objKH.khoakhachang()
 
+                        Dim iRowCount As Integer
+                        Dim i As Integer
+                        iRowCount = GridData.RowCount
+                        For i = 0 To iRowCount - 1
+                            Phuong = NotNull(GridData.GetRow(i).Cells.Item("Phuong").Value, " ")
+                            Quan = NotNull(GridData.GetRow(i).Cells.Item("Quan").Value, " ")
+                            Email = NotNull(GridData.GetRow(i).Cells.Item("Email").Value, " ")
+                            Masothue = NotNull(GridData.GetRow(i).Cells.Item("Masothue").Value, " ")
+                            loai_kh = NotNull(GridData.GetRow(i).Cells.Item("LoaiKH").Value, "Le")
+                            dien_thoai = NotNull(GridData.GetRow(i).Cells.Item("Phone").Value, " ")
+                            cmnd = NotNull(GridData.GetRow(i).Cells.Item("CMND").Value, " ")
+                            ' NgaySinhKH must be text in exactly dd/MM/yyyy, e.g. "05/03/1990"; an
+                            ' empty cell becomes today's date, and any other format throws, leaving
+                            ' the rows before it already written.
+                            ngaysinhkh = Date.ParseExact(NotNull(GridData.GetRow(i).Cells.Item("NgaySinhKH").Value, Now.ToString("dd/MM/yyyy")), "dd/MM/yyyy", culture)
+                            Dim intRows As Integer
+                            ' A positive result is passed to UpdateKhachhang as the record to update;
+                            ' zero or less inserts a new customer.
+                            intRows = objKH.CheckMakh(GridData.GetRow(i).Cells.Item("Makh").Value)
+                            If intRows > 0 Then
+                                Call objKH.UpdateKhachhang(intRows, GridData.GetRow(i).Cells.Item("Tenkh").Value, _
+                                GridData.GetRow(i).Cells.Item("Diachi").Value, _
+                                 Masothue, Phuong, Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
+                                 dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
+                            Else
+                                Call objKH.InsertKhachhang(GridData.GetRow(i).Cells.Item("Makh").Value, _
+                                                           GridData.GetRow(i).Cells.Item("Tenkh").Value, _
+                                                           GridData.GetRow(i).Cells.Item("Diachi").Value, _
+                                                            Masothue, _
+                                                            Phuong, _
+                                                           Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
+                                                           dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
+                            End If
+                            ' The delete must run before the insert for the same Makh so the row's
+                            ' MANV is the link written last.
+                            Call objKH.DeleteKhachhangNV1(GridData.GetRow(i).Cells.Item("Makh").Value)
+
+                            Call objKH.InsertKhachhangNV(GridData.GetRow(i).Cells.Item("Makh").Value, GridData.GetRow(i).Cells.Item("MANV").Value)
+                        Next
+                    Else
+                        Exit Sub
+                    End If
+
+                Else
+
+                    ' This loop repeats the per-row work of the Yes branch; a change to one must be
+                    ' made in both.
                     Dim iRowCount As Integer
                     Dim i As Integer
                     iRowCount = GridData.RowCount
@@ -66,92 +114,47 @@ Public Class frmKhachhangImport
                         loai_kh = NotNull(GridData.GetRow(i).Cells.Item("LoaiKH").Value, "Le")
                         dien_thoai = NotNull(GridData.GetRow(i).Cells.Item("Phone").Value, " ")
                         cmnd = NotNull(GridData.GetRow(i).Cells.Item("CMND").Value, " ")
-                        ' NgaySinhKH must be text in exactly dd/MM/yyyy, e.g. "05/03/1990"; an
-                        ' empty cell becomes today's date, and any other format throws, leaving
-                        ' the rows before it already written.
                         ngaysinhkh = Date.ParseExact(NotNull(GridData.GetRow(i).Cells.Item("NgaySinhKH").Value, Now.ToString("dd/MM/yyyy")), "dd/MM/yyyy", culture)
                         Dim intRows As Integer
-                        ' A positive result is passed to UpdateKhachhang as the record to update;
-                        ' zero or less inserts a new customer.
                         intRows = objKH.CheckMakh(GridData.GetRow(i).Cells.Item("Makh").Value)
                         If intRows > 0 Then
                             Call objKH.UpdateKhachhang(intRows, GridData.GetRow(i).Cells.Item("Tenkh").Value, _
-                            GridData.GetRow(i).Cells.Item("Diachi").Value, _
-                             Masothue, Phuong, Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
-                             dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
+                                                    GridData.GetRow(i).Cells.Item("Diachi").Value, _
+                                                    Masothue, Phuong, Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
+                                                    dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
                         Else
-                            Call objKH.InsertKhachhang(GridData.GetRow(i).Cells.Item("Makh").Value, _
-                                                       GridData.GetRow(i).Cells.Item("Tenkh").Value, _
+                            Call objKH.InsertKhachhang(GridData.GetRow(i).Cells.Item("Makh").Value, GridData.GetRow(i).Cells.Item("Tenkh").Value, _
                                                        GridData.GetRow(i).Cells.Item("Diachi").Value, _
-                                                        Masothue, _
-                                                        Phuong, _
-                                                       Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
+                                                        Masothue, Phuong, Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
                                                        dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
                         End If
-                        ' The delete must run before the insert for the same Makh so the row's
-                        ' MANV is the link written last.
+
                         Call objKH.DeleteKhachhangNV1(GridData.GetRow(i).Cells.Item("Makh").Value)
 
                         Call objKH.InsertKhachhangNV(GridData.GetRow(i).Cells.Item("Makh").Value, GridData.GetRow(i).Cells.Item("MANV").Value)
                     Next
-                Else
-                    Exit Sub
                 End If
 
-            Else
+                Dim dtTenKH As DataTable = New DataTable
+                Dim dtSource As DataTable = TryCast(GridData.DataSource, DataTable)
+                Dim dView As DataView = New DataView(dtSource)
 
-                ' This loop repeats the per-row work of the Yes branch; a change to one must be
-                ' made in both.
-                Dim iRowCount As Integer
-                Dim i As Integer
-                iRowCount = GridData.RowCount
-                For i = 0 To iRowCount - 1
-                    Phuong = NotNull(GridData.GetRow(i).Cells.Item("Phuong").Value, " ")
-                    Quan = NotNull(GridData.GetRow(i).Cells.Item("Quan").Value, " ")
-                    Email = NotNull(GridData.GetRow(i).Cells.Item("Email").Value, " ")
-                    Masothue = NotNull(GridData.GetRow(i).Cells.Item("Masothue").Value, " ")
-                    loai_kh = NotNull(GridData.GetRow(i).Cells.Item("LoaiKH").Value, "Le")
-                    dien_thoai = NotNull(GridData.GetRow(i).Cells.Item("Phone").Value, " ")
-                    cmnd = NotNull(GridData.GetRow(i).Cells.Item("CMND").Value, " ")
-                    ngaysinhkh = Date.ParseExact(NotNull(GridData.GetRow(i).Cells.Item("NgaySinhKH").Value, Now.ToString("dd/MM/yyyy")), "dd/MM/yyyy", culture)
-                    Dim intRows As Integer
-                    intRows = objKH.CheckMakh(GridData.GetRow(i).Cells.Item("Makh").Value)
-                    If intRows > 0 Then
-                        Call objKH.UpdateKhachhang(intRows, GridData.GetRow(i).Cells.Item("Tenkh").Value, _
-                                                GridData.GetRow(i).Cells.Item("Diachi").Value, _
-                                                Masothue, Phuong, Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
-                                                dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
-                    Else
-                        Call objKH.InsertKhachhang(GridData.GetRow(i).Cells.Item("Makh").Value, GridData.GetRow(i).Cells.Item("Tenkh").Value, _
-                                                   GridData.GetRow(i).Cells.Item("Diachi").Value, _
-                                                    Masothue, Phuong, Quan, GridData.GetRow(i).Cells.Item("Thanhpho").Value, _
-                                                   dien_thoai, loai_kh, Email, cmnd, ngaysinhkh, True)
+                ' Keeps distinct (MANV, TENNV) pairs, e.g. rows (SM-0001, X), (SM-0001, X), (SM-0002,
+                ' Y) give two pairs; one MANV spelled with two names gives two pairs.
+                Dim dtDistinct As DataTable = dView.ToTable(True, "MANV", "TENNV")
+
+                objKH = New ClMaster
+                For Each row2 As DataRow In dtDistinct.Rows
+                    If objKH.CheckManv(row2(0)) <= 0 Then
+                        ' A new salesperson gets today's date for both date fields and empty strings
+                        ' for the rest.
+                        Call objKH.InsertNhanvien(row2(0), row2(1), Now.Date, Now.Date, "", "", "", "", "", "", True)
                     End If
-
-                    Call objKH.DeleteKhachhangNV1(GridData.GetRow(i).Cells.Item("Makh").Value)
-
-                    Call objKH.InsertKhachhangNV(GridData.GetRow(i).Cells.Item("Makh").Value, GridData.GetRow(i).Cells.Item("MANV").Value)
-                Next
-            End If
-
-            Dim dtTenKH As DataTable = New DataTable
-            Dim dtSource As DataTable = TryCast(GridData.DataSource, DataTable)
-            Dim dView As DataView = New DataView(dtSource)
-
-            ' Keeps distinct (MANV, TENNV) pairs, e.g. rows (SM-0001, X), (SM-0001, X), (SM-0002,
-            ' Y) give two pairs; one MANV spelled with two names gives two pairs.
-            Dim dtDistinct As DataTable = dView.ToTable(True, "MANV", "TENNV")
-
-            objKH = New ClMaster
-            For Each row2 As DataRow In dtDistinct.Rows
-                If objKH.CheckManv(row2(0)) <= 0 Then
-                    ' A new salesperson gets today's date for both date fields and empty strings
-                    ' for the rest.
-                    Call objKH.InsertNhanvien(row2(0), row2(1), Now.Date, Now.Date, "", "", "", "", "", "", True)
-                End If
-            Next row2
-            MessageBox.Show("Đã cập nhập thành công", "Thành công", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            frm.Close()
+                Next row2
+                MessageBox.Show("Đã cập nhập thành công", "Thành công", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Finally
+                frm.Close()
+            End Try
         Else : Exit Sub
         End If
         ' Clearing the grid means the file must be read again before another import.
@@ -243,7 +246,7 @@ Public Class frmKhachhangImport
         Dim strConnectionString As String = ""
         ' .xlsx needs the ACE 12.0 provider; any other extension is opened as an .xls through Jet
         ' 4.0.
-        If ext.Contains("xlsx") Then
+        If ext.ToLower().Contains("xlsx") Then
             strConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & txtThumuc.Text & ";Extended Properties=Excel 12.0;"
         Else
             strConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & txtThumuc.Text & ";Extended Properties=Excel 8.0;"

@@ -4,11 +4,9 @@ Public Class frmKhongmua
     Public Event btnKhongmua()
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnKhongmua()
     End Sub
     ''' <summary>
-    ''' Raised on every close path, so a close from btnClose raises btnKhongmua twice: once here and
-    ''' once after Close returns.
+    ''' Raised on every close path, a close from btnClose included.
     ''' </summary>
     Private Sub frmKhongmua_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RaiseEvent btnKhongmua()
@@ -23,10 +21,13 @@ Public Class frmKhongmua
     Private Sub FillGrid(ByVal sTungay As Date, ByVal sDenngay As Date)
         Dim frm As New frmStatus
         frm.Show("Đang đọc dữ liệu, Vui lòng đợi trong giây lát...")
-        objKhongmua = New ClReport
-        ' Only the first table of the result is bound to the grid.
-        GridData.DataSource = objKhongmua.GetKHKhongmua(sTungay, sDenngay).Tables(0)
-        frm.Close()
+        Try
+            objKhongmua = New ClReport
+            ' Only the first table of the result is bound to the grid.
+            GridData.DataSource = objKhongmua.GetKHKhongmua(sTungay, sDenngay).Tables(0)
+        Finally
+            frm.Close()
+        End Try
     End Sub
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         ' Equal dates pass; only a start after the end is rejected.
@@ -47,10 +48,13 @@ Public Class frmKhongmua
                 ' FileMode.Create overwrites any KHkhongmua.xls already in that folder.
                 Dim strPath As New IO.FileStream(sfilename, IO.FileMode.Create, IO.FileAccess.Write)
                 frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                GridDataExporter.Export(strPath)
-                strPath.Flush()
-                strPath.Close()
-                frm.Close()
+                Try
+                    GridDataExporter.Export(strPath)
+                    strPath.Flush()
+                Finally
+                    strPath.Close()
+                    frm.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel", MsgBoxStyle.Information, "Thông báo")
             End If
         Else : MsgBox("Không có dữ liệu kết chuyển Excel, tên tập tin là: KHkhongmua", MsgBoxStyle.Information, "Thông báo")

@@ -104,7 +104,7 @@ Public Class frmNhanvienEdit
             End If
             ' A code must be 1 to 8 characters. For example, 9 characters or an empty box is
             ' rejected.
-            If Trim(txtManv.TextLength) > 8 Or Trim(txtManv.TextLength) <= 0 Then
+            If Len(Trim(txtManv.Text)) > 8 Or Len(Trim(txtManv.Text)) <= 0 Then
                 MsgBox("Vui lòng nhập mã nhân viên.", MsgBoxStyle.Exclamation, "Warning")
                 txtManv.Focus()
                 Exit Sub

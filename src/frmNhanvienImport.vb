@@ -6,9 +6,6 @@ Public Class frmNhanvienImport
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        ' Me.Close() already runs FormClosing, which raises btnImportNV, so this button raises the
-        ' event twice.
-        RaiseEvent btnImportNV()
     End Sub
     Private Sub frmNhanvienImport_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RaiseEvent btnImportNV()

@@ -6,11 +6,10 @@ Public Class frmSanpham
     Dim SPLuachon As Integer
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnSanpham()
     End Sub
 
     ''' <summary>
-    ''' Me.Close runs this handler too, so a Close-button click raises btnSanpham twice.
+    ''' Me.Close runs this handler too, so a Close-button click raises btnSanpham once.
     ''' </summary>
     Private Sub frmSanpham_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RaiseEvent btnSanpham()
@@ -53,10 +52,13 @@ Public Class frmSanpham
                 ' FileMode.Create overwrites any DanhsachSanpham.xls already in the chosen folder.
                 fs = New FileStream(Path, FileMode.Create, FileAccess.Write)
                 fFileStatus.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                Grid.ExportToXls(fs)
-                fs.Flush()
-                fs.Close()
-                fFileStatus.Close()
+                Try
+                    Grid.ExportToXls(fs)
+                    fs.Flush()
+                Finally
+                    fs.Close()
+                    fFileStatus.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: DanhsachSanpham.xls", MsgBoxStyle.Information, "Thông báo")
             End If
         Else

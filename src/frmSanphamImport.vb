@@ -7,7 +7,6 @@ Public Class frmSanphamImport
     Dim objSP As ClMaster
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnImportSP()
     End Sub
 
     Private Sub frmSanphamImport_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

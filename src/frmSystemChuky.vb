@@ -22,7 +22,6 @@ Public Class frmSystemChuky
 
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnSystemChuky()
     End Sub
 
     Private Sub frmSystemChuky_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

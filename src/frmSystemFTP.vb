@@ -4,7 +4,6 @@ Public Class frmSystemFTP
 
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnSystemFTP()
     End Sub
 
     ''' <summary>

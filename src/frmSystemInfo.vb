@@ -6,7 +6,6 @@ Public Class frmSystemInfo
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        RaiseEvent btnSystemInfo()
     End Sub
 
     ''' <summary>

@@ -261,7 +261,7 @@ Partial Class frmTonkho
         Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colMaSP, Me.colTenSP, Me.colNhanSP, Me.colDVT, Me.colGia, Me.colTonKM, Me.colTonHB, Me.colTonCK, Me.colGTTON, Me.Cltienhb, Me.Cltienkm})
         Me.GridView1.GridControl = Me.Grid1
         Me.GridView1.GroupFormat = ""
-        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "GTTONs", Me.colTonCK, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienhb", Me.colTonHB, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienkm", Me.colTonHB, " Sum={0:c2} ")})
+        Me.GridView1.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "GTTONs", Me.colTonCK, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienhb", Me.colTonHB, " Sum={0:c2} "), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "tienkm", Me.colTonKM, " Sum={0:c2} ")})
         Me.GridView1.Name = "GridView1"
         Me.GridView1.OptionsBehavior.AutoExpandAllGroups = True
         Me.GridView1.OptionsFind.SearchInPreview = True

@@ -9,9 +9,7 @@ Public Class frmTonkho
     Event btnTonkho()
     Private objTonkho As ClReport
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        ' FormClosing already raises btnTonkho, so this click notifies listeners twice.
         Me.Close()
-        RaiseEvent btnTonkho()
     End Sub
 
     Private Sub frmTonkho_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -40,10 +38,13 @@ Public Class frmTonkho
                 ' FileMode.Create overwrites any earlier BCTonkho.xls in the chosen folder.
                 fs = New System.IO.FileStream(sfilename, IO.FileMode.Create, IO.FileAccess.Write)
                 frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                Grid1.ExportToXls(fs)
-                fs.Flush()
-                fs.Close()
-                frm.Close()
+                Try
+                    Grid1.ExportToXls(fs)
+                    fs.Flush()
+                Finally
+                    fs.Close()
+                    frm.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: BCTonkho.xls", MsgBoxStyle.Information, "Thông báo")
             End If
         Else

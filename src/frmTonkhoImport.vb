@@ -11,8 +11,6 @@ Public Class frmTonkhoImport
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        ' Me.Close also raises this event through FormClosing, so this button raises it twice.
-        RaiseEvent btnImportTK()
     End Sub
 
     Private Sub frmTonkhoImport_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -94,7 +92,7 @@ Public Class frmTonkhoImport
                 Return False
             End If
 
-            If Convert.IsDBNull(Me.GridData.GetRow(i).Cells("Tonhb").Value) Or Me.GridData.GetRow(i).Cells("Tonck").Value < 0 Then
+            If Convert.IsDBNull(Me.GridData.GetRow(i).Cells("Tonhb").Value) OrElse Me.GridData.GetRow(i).Cells("Tonhb").Value < 0 Then
                 MessageBox.Show("Số lượng tồn kho hàng bán không đúng", "Lỗi tồn kho", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.GridData.CurrentColumn = Me.GridData.RootTable.Columns("Tonhb")
                 Me.GridData.Focus()

@@ -13,9 +13,6 @@ Public Class frmTonkhoSV
     Public Event btnTonkho()
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
-        ' Close already raises FormClosing, which raises btnTonkho too, so this path raises it
-        ' twice.
-        RaiseEvent btnTonkho()
     End Sub
     Private Sub frmTonkhoSV_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RaiseEvent btnTonkho()
@@ -55,10 +52,13 @@ Public Class frmTonkhoSV
                 ' FileMode.Create overwrites an earlier BCTonkhoSV.xls in the chosen folder.
                 Dim objfs As New FileStream(strFileName, FileMode.Create, FileAccess.Write)
                 objStatus.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                Grid1.ExportToXls(objfs)
-                objfs.Flush()
-                objfs.Close()
-                objStatus.Close()
+                Try
+                    Grid1.ExportToXls(objfs)
+                    objfs.Flush()
+                Finally
+                    objfs.Close()
+                    objStatus.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: BCTonkhoSV.xls", MsgBoxStyle.Information, "Thông báo")
             End If
         Else

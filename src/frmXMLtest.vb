@@ -3,9 +3,10 @@ Option Compare Text
 Public Class frmXMLtest
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
-        ' The dialog result is ignored; on cancel FileName keeps its previous value.
-        OpenFile.ShowDialog()
-        txtfilename.Text = OpenFile.FileName
+        ' On cancel the box keeps the file chosen before.
+        If OpenFile.ShowDialog() = DialogResult.OK Then
+            txtfilename.Text = OpenFile.FileName
+        End If
     End Sub
 
     Private Sub btnConvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConvert.Click

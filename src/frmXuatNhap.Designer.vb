@@ -224,7 +224,7 @@ Partial Class frmXuatNhap
         StyleFormatCondition1.Appearance.Options.UseBackColor = True
         StyleFormatCondition1.Column = Me.colTonCK
         StyleFormatCondition1.Condition = DevExpress.XtraGrid.FormatConditionEnum.Less
-        StyleFormatCondition1.Expression = "0"
+        StyleFormatCondition1.Value1 = 0
         Me.GridView1.FormatConditions.AddRange(New DevExpress.XtraGrid.StyleFormatCondition() {StyleFormatCondition1})
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"

@@ -7,9 +7,7 @@ Public Class frmXuatNhap
     Public Event btnXuatNhap()
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        ' Close already raises btnXuatNhap from FormClosing, so a click here raises it twice.
         Me.Close()
-        RaiseEvent btnXuatNhap()
     End Sub
 
     Private Sub frmXuatNhap_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -20,13 +18,16 @@ Public Class frmXuatNhap
     Private Sub FillGrid(ByVal sTungay As Date, ByVal sDenngay As Date)
         Dim stMsg As New frmStatus
         stMsg.Show("Đang đọc dữ liệu, Vui lòng đợi trong giây lát...")
-        objXuatNhap = New ClReport
-        ' The value columns multiply Gia by the quantity fields, so the first table must carry
-        ' those field names. For example, Gia 12,000 and TonCK 5 give tientoncuoi 60,000, which is
-        ' summed in the Tồn Cuối Kỳ footer.
-        Me.GridControl1.DataSource = objXuatNhap.GetXuatNhap(sTungay, sDenngay).Tables(0)
-        Me.lblTS.Text = Me.GridView1.RowCount
-        stMsg.Close()
+        Try
+            objXuatNhap = New ClReport
+            ' The value columns multiply Gia by the quantity fields, so the first table must carry
+            ' those field names. For example, Gia 12,000 and TonCK 5 give tientoncuoi 60,000, which is
+            ' summed in the Tồn Cuối Kỳ footer.
+            Me.GridControl1.DataSource = objXuatNhap.GetXuatNhap(sTungay, sDenngay).Tables(0)
+            Me.lblTS.Text = Me.GridView1.RowCount
+        Finally
+            stMsg.Close()
+        End Try
     End Sub
 
     Private Sub frmXuatNhap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -52,7 +53,7 @@ Public Class frmXuatNhap
         If (e.RowHandle >= 0) Then
             ' Only data rows are tested, because the auto-filter row and group rows have negative
             ' handles. A negative closing stock shades the whole row white to violet.
-            If (CDbl(View.GetRowCellValue(e.RowHandle, View.Columns("colTonCK"))) < 0) Then
+            If (CDbl(View.GetRowCellValue(e.RowHandle, View.Columns("TonCK"))) < 0) Then
                 e.Appearance.BackColor = Color.White
                 e.Appearance.BackColor2 = Color.MediumVioletRed
             End If
@@ -71,10 +72,13 @@ Public Class frmXuatNhap
                 Dim Folderpath As String = FoldertoSave.SelectedPath & "\" & "BCXuatNhapTon.xls"
                 Dim fs As New FileStream(Folderpath, FileMode.Create, FileAccess.Write)
                 stMsg.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
-                Me.GridControl1.ExportToXls(fs)
-                fs.Flush()
-                fs.Close()
-                stMsg.Close()
+                Try
+                    Me.GridControl1.ExportToXls(fs)
+                    fs.Flush()
+                Finally
+                    fs.Close()
+                    stMsg.Close()
+                End Try
                 MsgBox("Đã kết chuyển ra Excel, tên tập tin: BCXuatNhapTon.xls", MsgBoxStyle.Information, "Thông báo")
             End If
         Else

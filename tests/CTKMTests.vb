@@ -61,15 +61,16 @@ Public Class CTKMTests
         Db.Exec("INSERT INTO CTKMKM (Mact, MaSP, Soluong) VALUES ('KM01', 'SP03', 1)")
         UI.Run(Sub()
                    Dim list = CType(UI.Open("Chương trình KM"), frmCTKM)
+                   Input.SelectRow(list.GridData, 1)
                    UI.Dialog(Of CTKM_AUTO)(Sub() list.btnDetail.PerformClick(),
                        Sub(f)
-                           Assert.Equal("KM01|Mua nước tặng ly|Tặng hàng khuyến mãi", f.txtMact.Text & "|" & f.txtTenct.Text & "|" & f.txtLoaict.Text)
-                           Assert.Equal(2, f.GridView1.RowCount)
-                           Assert.Equal("SP03", f.GridView2.GetRowCellValue(0, "MaSP"))
-                           f.txtCTKM.Value = "KM02"
                            Assert.Equal("KM02|4|Chiết khấu theo tỷ lệ %", f.txtMact.Text & "|" & CDec(f.txtTyleCK.Value) & "|" & f.txtLoaict.Text)
                            Assert.Equal(1, f.GridView1.RowCount)
                            Assert.Equal(0, f.GridView2.RowCount)
+                           f.txtCTKM.Value = "KM01"
+                           Assert.Equal("KM01|Mua nước tặng ly|Tặng hàng khuyến mãi", f.txtMact.Text & "|" & f.txtTenct.Text & "|" & f.txtLoaict.Text)
+                           Assert.Equal(2, f.GridView1.RowCount)
+                           Assert.Equal("SP03", f.GridView2.GetRowCellValue(0, "MaSP"))
                        End Sub)
                End Sub)
     End Sub

@@ -61,10 +61,11 @@ Public Class ImportTests
         Db.Fresh()
         Db.Exec("INSERT INTO Nhanvien (Manv, Hoten) VALUES ('SM-0001', 'Trần Bình')")
         Db.Exec("INSERT INTO Khachhang (Makh, Tenkh, Active) VALUES ('KH000001', 'Tên cũ', 1)")
-        Dim file = Sheets.Write("Khachhang", KhachhangHeader, KhachhangRow("KH000001", "Cửa hàng An", "SM-0001"), KhachhangRow("KH000002", "Tạp hóa Bình", "SM-0001"))
-        ImportKhachhang(file, DialogResult.No)
+        Dim file = Sheets.Write("Khachhang", KhachhangHeader, KhachhangRow("KH000001", "Cửa hàng An", "SM-0001"), KhachhangRow("KH000002", "Tạp hóa Bình", "SM-0002"))
+        Assert.Equal({"Đã có khách hàng rồi, bán có muốn Import "}, ImportKhachhang(file, DialogResult.No))
         Assert.Equal("KH000001 Tên cũ 1", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', Makh, Tenkh, Active)) FROM Khachhang"))
         Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM KhachhangNV")))
+        Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM Nhanvien")))
     End Sub
 
     <Fact>
@@ -153,10 +154,12 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub TonkhoRowWithoutCodeStopsTheImport()
+    Public Sub TonkhoBadRowStopsTheImport()
         XuatkhoTests.Seed()
         Dim file = Sheets.Write("Tonkho", TonkhoHeader, New Object() {Nothing, 30, 25, 5, 0})
         Assert.Equal({"Mã sản phẩm không đúng"}, ImportTonkho(file))
+        file = Sheets.Write("Tonkho", TonkhoHeader, New Object() {"SP01", 30, -5, 35, 0})
+        Assert.Equal({"Số lượng tồn kho hàng bán không đúng"}, ImportTonkho(file))
         Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM Tonkho WHERE TonCK <> 0")))
     End Sub
 

@@ -68,15 +68,41 @@ Public Class KhachhangTests
     End Sub
 
     <Fact>
+    Public Sub MTCodeNotEndingInDigitsAndEmptyDiscountSaveAndKeepCounter()
+        Db.Fresh()
+        Db.Exec("UPDATE Hethong SET Giatri = 'MT' WHERE ID = 1")
+        UI.Run(Sub()
+                   Dim shown = AddThrough(Of frmKhachhangEdit)("Khách hàng", Sub(f)
+                                                           f.txtMakh.Text = "SAOVANG"
+                                                           f.txtTenkh.Text = "Siêu thị Sao"
+                                                           f.txtThanhpho.Value = "Đà Nẵng"
+                                                           f.btnSave.PerformClick()
+                                                           Assert.False(f.Visible)
+                                                       End Sub)
+                   shown.AddRange(AddThrough(Of frmKhachhangEditNew)("Khách hàng DMS", Sub(f)
+                                                                    f.txtMakh.Text = "MTBIEN"
+                                                                    f.txtTenkh.Text = "Siêu thị Biển"
+                                                                    f.txtThanhpho.Value = "Đà Nẵng"
+                                                                    f.btnSave.PerformClick()
+                                                                    Assert.False(f.Visible)
+                                                                End Sub))
+                   Assert.Empty(shown)
+                   Assert.Equal("MTBIEN 0,SAOVANG 0", Db.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', Makh, chietkhau) ORDER BY Makh) FROM Khachhang"))
+                   Assert.Equal("000001", Db.Scalar("SELECT Giatri FROM Hethong WHERE ID = 11"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditLoadsSavesAndProvinceReloadsDistricts()
         Db.Fresh()
-        Db.Exec("INSERT INTO Khachhang (Makh, Tenkh, Diachi, Thanhpho, Quan, Active) VALUES ('KH000001', 'Cửa hàng An', '12 Trần Phú', 'Hà Nội', 'Ba Đình', 1)")
+        Db.Exec("INSERT INTO Khachhang (Makh, Tenkh, Diachi, Thanhpho, Quan, Active) VALUES ('KH000001', 'Cửa hàng An', '12 Trần Phú', 'Hà Nội', 'Cầu Giấy', 1)")
         UI.Run(Sub()
                    Dim list = CType(UI.Open("Khách hàng"), frmKhachhang)
                    UI.Dialog(Of frmKhachhangEdit)(Sub() list.btnEdit.PerformClick(),
                        Sub(f)
                            Assert.Equal("KH000001|Cửa hàng An|12 Trần Phú", f.txtMakh.Text & "|" & f.txtTenkh.Text & "|" & f.txtDiachi.Text)
                            Assert.True(f.txtActive.Checked)
+                           Assert.Equal("Cầu Giấy", f.txtQuan.Text)
                            f.txtThanhpho.Value = "Đà Nẵng"
                            Assert.Equal(3, CType(f.txtQuan.DataSource, DataTable).Rows.Count)
                            f.txtQuan.Value = "Hải Châu"
@@ -84,6 +110,7 @@ Public Class KhachhangTests
                            f.btnSave.PerformClick()
                        End Sub)
                    Assert.Equal("Cửa hàng An Phát|Đà Nẵng|Hải Châu", Db.Scalar("SELECT CONCAT(Tenkh, '|', Thanhpho, '|', Quan) FROM Khachhang"))
+                   Assert.Equal(DBNull.Value, Db.Scalar("SELECT NgaySinh FROM Khachhang"))
                    Assert.Equal("Cửa hàng An Phát", list.GridData.GetValue("Tenkh"))
                End Sub)
     End Sub
@@ -101,13 +128,14 @@ Public Class KhachhangTests
                            f.btnSave.PerformClick()
                        End Sub)
                    Assert.Equal("000002", Db.Scalar("SELECT Giatri FROM Hethong WHERE ID = 11"))
+                   Db.Exec("UPDATE Khachhang SET Email = 'minh@example.com', CMND = '0123', NgaySinh = '1990-02-01'")
                    UI.Dialog(Of frmKhachhangEditNew)(Sub() list.btnEdit.PerformClick(),
                        Sub(f)
                            Assert.Equal("Tạp hóa Minh", f.txtTenkh.Text)
                            f.txtPhone.Text = "0909"
                            f.btnSave.PerformClick()
                        End Sub)
-                   Assert.Equal("Tạp hóa Minh|Cần Thơ|0909", Db.Scalar("SELECT CONCAT(Tenkh, '|', Thanhpho, '|', Phone) FROM Khachhang WHERE Makh = 'KH000001'"))
+                   Assert.Equal("Tạp hóa Minh|Cần Thơ|0909|minh@example.com|0123|1990-02-01", Db.Scalar("SELECT CONCAT_WS('|', Tenkh, Thanhpho, Phone, Email, CMND, NgaySinh) FROM Khachhang WHERE Makh = 'KH000001'"))
                End Sub)
     End Sub
 

@@ -85,10 +85,14 @@ Public Class ReportTests
     <Fact>
     Public Sub TonkhoSVReadsHeadOfficeStockOrSaysNoConnection()
         Seed()
+        Db.Exec("UPDATE Tonkho SET TonCK = 0, TonHB = 0 WHERE MaSP = 'SP02'")
         UI.Run(Sub()
                    Dim frm = CType(UI.Open("Tồn kho server"), frmTonkhoSV)
                    Assert.Equal("2", frm.lblTS.Text)
                    Assert.Equal(10.0, CDbl(frm.GridView1.GetRowCellValue(0, "TonCK")))
+                   Assert.Equal(0.0, CDbl(frm.GridView1.GetRowCellValue(1, "TonCK")))
+                   Assert.Equal(Drawing.Color.Empty, Export.CellColour(frm.GridView1, 0, "TonCK"))
+                   Assert.Equal(Drawing.Color.Red, Export.CellColour(frm.GridView1, 1, "TonCK"))
                    Assert.Equal(2, Export.Run(frm.FoldertoSave, frm.btnExportXLS, "BCTonkhoSV.xls").LastRowNum - 1)
                    Db.Exec("UPDATE Hethong SET Giatri = 'NPP999' WHERE ID = 4")
                    Assert.Equal({"Không kết nối máy chủ"}, UI.Messages(Sub() frm.btnRefresh.PerformClick()))
@@ -138,6 +142,7 @@ Public Class ReportTests
                    Dim frm = CType(UI.Open("Doanh số CTKM"), frmDoanhsoCTKM)
                    Input.DoubleClickRow(CType(frm.GridControl.Controls(0), DataGridView), 0)
                    Assert.True(frm.IsDisposed)
+                   Assert.Single(UI.Main().MdiChildren)
                    Assert.Equal("Phiếu xuất kho XK01", UI.Main().ActiveMdiChild.Text)
                End Sub)
     End Sub

@@ -14,7 +14,10 @@ Public Class SystemTests
                    Assert.Equal(CLng(Db.Scalar("SELECT COUNT(*) FROM Hethong WHERE Nhom = 'NPP'")), CLng(frm.GridData.RowCount))
                    GridInput.EditCell(frm.GridData, RowOf(frm.GridData, 2), "Giatri", "NPP Bình Minh")
                    Assert.Equal("NPP Bình Minh", Db.Scalar("SELECT Giatri FROM Hethong WHERE ID = 2"))
-                   frm.Close()
+                   Dim closed = 0
+                   AddHandler frm.btnSystemInfo, Sub() closed += 1
+                   frm.btnClose.PerformClick()
+                   Assert.Equal(1, closed)
                    frm = CType(UI.Open("Thông tin hệ thống"), frmSystemInfo)
                    Assert.Equal("NPP Bình Minh", frm.GridData.GetRow(RowOf(frm.GridData, 2)).Cells("Giatri").Value)
                End Sub)
@@ -28,6 +31,10 @@ Public Class SystemTests
                    Assert.Equal(CLng(Db.Scalar("SELECT COUNT(*) FROM Hethong WHERE Nhom = 'FTP'")), CLng(frm.GridData.RowCount))
                    GridInput.EditCell(frm.GridData, RowOf(frm.GridData, 7), "Giatri", "ftpuser")
                    Assert.Equal("ftpuser", Db.Scalar("SELECT Giatri FROM Hethong WHERE ID = 7"))
+                   Dim closed = 0
+                   AddHandler frm.btnSystemFTP, Sub() closed += 1
+                   frm.btnClose.PerformClick()
+                   Assert.Equal(1, closed)
                End Sub)
     End Sub
 

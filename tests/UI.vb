@@ -222,6 +222,15 @@ Public Module Export
         Application.DoEvents()
         Return colours
     End Function
+
+    ''' <summary>
+    ''' The back colour that the grid paints a cell with: its row's RowStyle, then the format
+    ''' conditions of its column.
+    ''' </summary>
+    Public Function CellColour(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String) As Drawing.Color
+        Dim paint = view.GetType().GetMethod("CellAppearance", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return CType(paint.Invoke(view, {row, view.Columns(field)}), DevExpress.Utils.AppearanceObject).BackColor
+    End Function
 End Module
 
 ''' <summary>

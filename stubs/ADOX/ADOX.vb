@@ -1,12 +1,33 @@
 ' Stand-in for the ADOX COM library (Microsoft ADO Ext. for DDL and Security), as
 ' CTKM_AUTO.CreateLinkedExternalTable uses it. It keeps what the caller sets; it does not open
-' or change any database.
+' or change any database, and its connection only records whether it was closed.
 
 Namespace ADOX
 
     Public Class Catalog
-        Public Property ActiveConnection As String
+        Private connection As Connection
+
+        ' A connection string set here opens a connection; reading gives that connection.
+        Public Property ActiveConnection As Object
+            Get
+                Return connection
+            End Get
+            Set(ByVal value As Object)
+                connection = New Connection With {.ConnectionString = CStr(value), .State = 1}
+            End Set
+        End Property
+
         Public ReadOnly Property Tables As New Tables
+    End Class
+
+    Public Class Connection
+        Public Property ConnectionString As String
+        ' 1 while open, 0 once closed, as ADO's State.
+        Public Property State As Integer
+
+        Public Sub Close()
+            State = 0
+        End Sub
     End Class
 
     Public Class Tables

@@ -64,12 +64,12 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property Column As GridColumn
         Public Property Condition As FormatConditionEnum
-        Public Property Expression As String = ""
+        Public Property Value1 As Object
 
-        ' Compares the cell value with the number written in Expression.
+        ' Compares the cell value with Value1, as the Equal and Less conditions do.
         Friend Function Matches(ByVal value As Object) As Boolean
-            If value Is Nothing OrElse Not IsNumeric(value) OrElse Not IsNumeric(Expression) Then Return False
-            Dim diff As Double = CDbl(value) - CDbl(Expression)
+            If value Is Nothing OrElse Not IsNumeric(value) OrElse Not IsNumeric(Value1) Then Return False
+            Dim diff As Double = CDbl(value) - CDbl(Value1)
             Return (Condition = FormatConditionEnum.Equal AndAlso diff = 0) OrElse (Condition = FormatConditionEnum.Less AndAlso diff < 0)
         End Function
     End Class
@@ -561,7 +561,7 @@ Namespace DevExpress.XtraGrid.Columns
 
         Default Public Overloads ReadOnly Property Item(ByVal name As String) As GridColumn
             Get
-                Return If(Find(Function(c) c.Name = name), Find(Function(c) c.FieldName = name))
+                Return Find(Function(c) c.FieldName = name)
             End Get
         End Property
     End Class
