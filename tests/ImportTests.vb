@@ -169,6 +169,7 @@ Public Class ImportTests
         Dim file = Sheets.Write("Sheet1", {"MaSP", "TenSP"}, New Object() {"SP01", "Nước suối"}, New Object() {"SP02", "Nước ngọt"})
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "caldavio-xml")
         IO.Directory.CreateDirectory(folder)
+        IO.File.Delete(IO.Path.Combine(folder, "Product.xml"))
         Dim before = Environment.CurrentDirectory
         Environment.CurrentDirectory = folder
         Try

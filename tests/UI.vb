@@ -269,10 +269,11 @@ Public Module Sheets
     End Function
 
     ''' <summary>
-    ''' Clicks the form's file button with the file dialog's name set to path.
+    ''' Clicks the form's file button and picks path as a user does: the file dialog shows the name
+    ''' and its Open button (the dialog's AcceptButton) is clicked, so the dialog answers OK.
     ''' </summary>
     Public Sub Choose(ByVal dialog As OpenFileDialog, ByVal button As Button, ByVal path As String)
         dialog.FileName = path
-        UI.Messages(Sub() button.PerformClick(), DialogResult.Cancel)
+        UI.WithDialogs(Sub(f) CType(f.AcceptButton, Button).PerformClick(), Sub() button.PerformClick())
     End Sub
 End Module
