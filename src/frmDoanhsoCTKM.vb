@@ -43,12 +43,12 @@ Public Class frmDoanhsoCTKM
         Dim View As GridView = sender
         ' Negative handles are group rows and the auto filter row, which have no data values.
         If (e.RowHandle >= 0) Then
-            Dim Column_Name1 As Double = View.GetRowCellValue(e.RowHandle, View.Columns(9))
-            Dim column_name2 As Double = View.GetRowCellValue(e.RowHandle, View.Columns(2))
-            If (Column_Name1 > column_name2) Then
+            Dim TLCKThuchien As Double = View.GetRowCellValue(e.RowHandle, View.Columns(9))
+            Dim TyleCK As Double = View.GetRowCellValue(e.RowHandle, View.Columns(2))
+            If (TLCKThuchien > TyleCK) Then
                 e.Appearance.BackColor = Color.White
                 e.Appearance.BackColor2 = Color.LightSkyBlue
-            ElseIf (Column_Name1 < column_name2) Then
+            ElseIf (TLCKThuchien < TyleCK) Then
                 e.Appearance.BackColor = Color.White
                 e.Appearance.BackColor2 = Color.Red
             End If
