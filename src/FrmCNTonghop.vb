@@ -142,19 +142,19 @@ Public Class frmCNTonghop
         End If
         Dim swl As frmStatus
         Dim sSavefile As String
-        Dim savepath As FileStream
+        Dim fs As FileStream
         If FoldertoSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
             swl = New frmStatus
             ' The file name is fixed, and FileMode.Create replaces any TonghopCongNo.xls already
             ' in the chosen folder without asking.
             sSavefile = FoldertoSave.SelectedPath & "\TonghopCongNo.xls"
-            savepath = New FileStream(sSavefile, FileMode.Create, FileAccess.Write)
+            fs = New FileStream(sSavefile, FileMode.Create, FileAccess.Write)
             swl.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
             Try
-                GridDataExporter.Export(savepath)
-                savepath.Flush()
+                GridDataExporter.Export(fs)
+                fs.Flush()
             Finally
-                savepath.Close()
+                fs.Close()
                 swl.Close()
             End Try
             MsgBox("Đã kết chuyển ra Excel, tên tập tin: TonghopCongNo", MsgBoxStyle.Information, "Thông báo")

@@ -46,13 +46,13 @@ Public Class frmKhongmua
                 Dim sfilename As String
                 sfilename = FoldertoSave.SelectedPath & "\" & "KHkhongmua.xls"
                 ' FileMode.Create overwrites any KHkhongmua.xls already in that folder.
-                Dim strPath As New IO.FileStream(sfilename, IO.FileMode.Create, IO.FileAccess.Write)
+                Dim fs As New IO.FileStream(sfilename, IO.FileMode.Create, IO.FileAccess.Write)
                 frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
                 Try
-                    GridDataExporter.Export(strPath)
-                    strPath.Flush()
+                    GridDataExporter.Export(fs)
+                    fs.Flush()
                 Finally
-                    strPath.Close()
+                    fs.Close()
                     frm.Close()
                 End Try
                 MsgBox("Đã kết chuyển ra Excel", MsgBoxStyle.Information, "Thông báo")

@@ -13,16 +13,16 @@ Public Class frmXMLtest
         If txtfilename.Text <> String.Empty Then
 
             Try
-                Dim strConn As New OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & txtfilename.Text & ";Extended Properties=Excel 8.0;")
+                Dim conn As New OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & txtfilename.Text & ";Extended Properties=Excel 8.0;")
 
-                Dim myAdapter As New OleDb.OleDbDataAdapter("select * from [Sheet1$]", strConn)
+                Dim myAdapter As New OleDb.OleDbDataAdapter("select * from [Sheet1$]", conn)
                 ' Fill names its first table Table; this mapping turns each row into a Product
                 ' element.
                 myAdapter.TableMappings.Add("Table", "Product")
 
                 Dim ds As New DataSet
                 myAdapter.Fill(ds)
-                strConn.Close()
+                conn.Close()
 
                 ' A relative path, so the file lands in the current working directory, replacing
                 ' any earlier one.
