@@ -140,22 +140,22 @@ Public Class frmCNTonghop
             MsgBox("Không có dữ liệu kết chuyển Excel", MsgBoxStyle.Information, "Thông báo")
             Exit Sub
         End If
-        Dim swl As frmStatus
+        Dim frm As frmStatus
         Dim sSavefile As String
         Dim fs As FileStream
         If FoldertoSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            swl = New frmStatus
+            frm = New frmStatus
             ' The file name is fixed, and FileMode.Create replaces any TonghopCongNo.xls already
             ' in the chosen folder without asking.
             sSavefile = FoldertoSave.SelectedPath & "\TonghopCongNo.xls"
             fs = New FileStream(sSavefile, FileMode.Create, FileAccess.Write)
-            swl.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
+            frm.Show("Đang kết chuyển Excel, vui lòng đợi trong giây lát...")
             Try
                 GridDataExporter.Export(fs)
                 fs.Flush()
             Finally
                 fs.Close()
-                swl.Close()
+                frm.Close()
             End Try
             MsgBox("Đã kết chuyển ra Excel, tên tập tin: TonghopCongNo", MsgBoxStyle.Information, "Thông báo")
         End If
