@@ -12,9 +12,9 @@ Public Class frmKhongmua
         RaiseEvent btnKhongmua()
     End Sub
     Private Sub frmKhongmua_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ClOutput As New ClOutput
-        txtTuNgay.Value = ClOutput.GetChukyNgayBD()
-        txtDenNgay.Value = ClOutput.GetChukyNgayKT()
+        Dim objOutput As New ClOutput
+        txtTuNgay.Value = objOutput.GetChukyNgayBD()
+        txtDenNgay.Value = objOutput.GetChukyNgayKT()
         ' The range defaults to the current business cycle, and the grid loads at once.
         FillGrid(txtTuNgay.Value, txtDenNgay.Value)
     End Sub
