@@ -139,9 +139,7 @@ Public Class frmCTKMEdit
     End Sub
     Private Sub FillLoaiCT()
         objCT = New ClMaster
-        Dim ds As DataSet = objCT.GetLoaiCT
-
-        Me.txtLoaict.DataSource = ds.Tables(0)
+        Me.txtLoaict.DataSource = objCT.GetLoaiCT.Tables(0)
         Me.txtLoaict.DisplayMember = "Diengiai"
         Me.txtLoaict.ValueMember = "LoaiCT"
     End Sub

@@ -77,8 +77,7 @@ Public Class frmDoanhsoCTKM
 
     Private Sub btnExportXLS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportXLS.Click
         If GridView2.RowCount > 0 Then
-            Dim result As DialogResult = Me.FoldertoSave.ShowDialog()
-            If result = Windows.Forms.DialogResult.OK Then
+            If Me.FoldertoSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim frm As New frmStatus
                 ' The file name is fixed and FileMode.Create overwrites an earlier export in the
                 ' same folder.
