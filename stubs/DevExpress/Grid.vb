@@ -555,7 +555,7 @@ Namespace DevExpress.XtraGrid.Columns
         End Function
     End Class
 
-    ' Columns(i) by position in the designer's order; Columns("name") by Name, else by FieldName.
+    ' Columns(i) by position in the designer's order; Columns("field") by FieldName.
     Public Class GridColumnCollection
         Inherits List(Of GridColumn)
 
