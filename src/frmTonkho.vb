@@ -62,8 +62,8 @@ Public Class frmTonkho
 
         ' Columns(7) is colTonCK (closing stock) only while the designer's column order holds;
         ' reordering the columns changes which value gets highlighted.
-        Dim Status As Double = CDbl(View.GetRowCellValue(e.RowHandle, View.Columns(7)))
-        If (Status < 0) Then
+        Dim TonCK As Double = CDbl(View.GetRowCellValue(e.RowHandle, View.Columns(7)))
+        If (TonCK < 0) Then
             e.Appearance.BackColor = Color.White
             e.Appearance.BackColor2 = Color.MediumVioletRed
         End If

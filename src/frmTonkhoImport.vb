@@ -45,8 +45,8 @@ Public Class frmTonkhoImport
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         objTK1 = New ClSystem()
-        Dim lngFrm As New frmStatus
-        lngFrm.Show("Đang Cập nhật  dữ liệu, Vui lòng đợi trong giây lát...")
+        Dim frm As New frmStatus
+        frm.Show("Đang Cập nhật  dữ liệu, Vui lòng đợi trong giây lát...")
         ' This runs before validation and before CheckTonkho, so it happens even when the save is
         ' refused.
         objTK1.UpdateNewDataTonkho()
@@ -67,17 +67,17 @@ Public Class frmTonkhoImport
                 ' it.
                 Me.GridData.DataSource = ""
             Else
-                lngFrm.Close()
+                frm.Close()
                 MessageBox.Show("Đã tồn tại giá trị tồn kho", "Lỗi dữ liệu", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
 
         Else
-            lngFrm.Close()
+            frm.Close()
             Exit Sub
         End If
 
-        lngFrm.Close()
+        frm.Close()
     End Sub
     ''' <summary>
     ''' Stops at the first bad row and focuses its column. An empty grid returns True.
