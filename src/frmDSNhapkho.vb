@@ -72,7 +72,7 @@ Public Class frmDSNhapkho
         txtTongTonkho.Value = CType(GridData.GetTotal(GridData.RootTable.Columns("GTNhap"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
         txtinvoi.Value = CType(GridData.GetTotal(GridData.RootTable.Columns("TienHD"), Janus.Windows.GridEX.AggregateFunction.Sum), Double)
     End Sub
-    Private Sub NumericEditBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtinvoi.Click
+    Private Sub txtinvoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtinvoi.Click
 
     End Sub
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
