@@ -59,7 +59,7 @@ Public Class frmChonKhachhang
             RaiseEvent modeupdate()
             Me.Close()
         Else
-            MsgBox("Không tồn tại khách hàng", 64, "Chọn khách hàng")
+            MsgBox("Không tồn tại khách hàng", MsgBoxStyle.Information, "Chọn khách hàng")
         End If
     End Sub
     Private Sub GridData_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridData.KeyDown
