@@ -174,8 +174,6 @@ Public Class frmKhachhangEdit
     Private Sub FillMakh()
         Dim hc As String = ""
         Dim sc As String = ""
-        Dim txt1 As String
-        Dim txt2 As String
         objKhachhang = New ClMaster
         ' The new code is the 2-character prefix joined to the 6-digit suffix, e.g. "AB" +
         ' "000124" gives "AB000124".
@@ -196,9 +194,7 @@ Public Class frmKhachhangEdit
             MsgBox("Lổi 6 ký tự cuối của Mã khách hàng", MsgBoxStyle.Exclamation, "Lỗi 6 ký tự")
             Me.Close()
         End If
-        txt1 = hc
-        txt2 = sc
-        txtMakh.Text = txt1 + txt2
+        txtMakh.Text = hc + sc
     End Sub
     Private Sub FillData()
         objKhachhang = New ClMaster
