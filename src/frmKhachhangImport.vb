@@ -53,8 +53,7 @@ Public Class frmKhachhangImport
                     If (dlgResult = DialogResult.No) Then
                         Exit Sub
                     ElseIf (dlgResult = DialogResult.Yes) Then
-                        Dim k As Integer
-                        k = objKH.khoakhachang()
+                        objKH.khoakhachang()
 
                         Dim iRowCount As Integer
                         Dim i As Integer
